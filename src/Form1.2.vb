@@ -1,0 +1,41 @@
+Imports AxTransPicture
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+
+End Class

@@ -1,0 +1,17 @@
+Public Class timer
+
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Saves whatever is typed, since the combo accepts entries beyond its list.
+        ecrireINI("temps", "temps", selecttime.Text)
+        valtimer1 = 0
+        ' With valtimer1 just zeroed, sec becomes "00".
+        sec = "0" + (valtimer1.ToString)
+        a.Hide()
+    End Sub
+
+    Private Sub timer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+End Class

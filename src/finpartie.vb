@@ -1,0 +1,4 @@
+Public Class finpartie
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -45,9 +45,9 @@ Module Module2
 
     Function lireINI(ByVal Entete As String, ByVal Variable As String) As String
 
-        ' valeur is never assigned, so the API receives no default and the Catch branch returns
-        ' Nothing.
-        Dim valeur As String
+        ' valeur is the default for a missing key and what the Catch branch returns. It starts
+        ' empty: Mono's marshalling throws on a Nothing string.
+        Dim valeur As String = ""
         Dim taille As Integer
 
         Try

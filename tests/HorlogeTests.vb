@@ -1,0 +1,69 @@
+Public Class HorlogeTests
+
+    Private Shared Sub Tic(ByVal fenetre As Form1, ByVal fois As Integer)
+        For fois = fois To 1 Step -1
+            Appelle(fenetre.Timer1, "OnTick", EventArgs.Empty)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ChaqueSecondeSAfficheEtLeTourPasseAuTempsChoisi()
+        Using fenetre = Ouvre()
+            a.selecttime.Text = "3"
+            valtimer1 = 0
+            Tic(fenetre, 2)
+            Assert.Equal("2", fenetre.Label3.Text)
+            Assert.Equal(1, tour)
+            Tic(fenetre, 1)
+            Assert.Equal(2, tour)
+            Assert.True(fenetre.bouleverte.Visible)
+            Assert.Equal(0, valtimer1)
+            Tic(fenetre, 3)
+            Assert.Equal(1, tour)
+            Assert.True(fenetre.boulerouge.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SeulLOrdinateurJoueDesQueLeTempsDuRougeEstEcoule()
+        Using fenetre = Ouvre(unjoueur:=True)
+            a.selecttime.Text = "3"
+            valtimer1 = 0
+            Tic(fenetre, 3)
+            Assert.Single(Boules(fenetre, "boulev").Where(Function(boule) boule.Top = 44))
+            Assert.Equal(1, tour)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeCompteRepartDeZeroApresSoixante()
+        Using fenetre = Ouvre()
+            a.selecttime.Text = "30"
+            valtimer1 = 59
+            Tic(fenetre, 1)
+            Assert.Equal("0", fenetre.Label3.Text)
+            Assert.Equal(0, valtimer1)
+            Assert.Equal(1, tour)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LeDialogueDeLHorlogeEnregistreLesSecondesChoisies()
+        Using fenetre = Ouvre()
+            valtimer1 = 2
+            Ensuite(Sub()
+                        a.selecttime.Text = "5"
+                        a.Button1.PerformClick()
+                    End Sub)
+            Lache(fenetre.chronometre)
+            Assert.False(a.Visible)
+            Assert.Equal("5", lireINI("temps", "temps"))
+            Assert.Equal(0, valtimer1)
+            Tic(fenetre, 4)
+            Assert.Equal(1, tour)
+            Tic(fenetre, 1)
+            Assert.Equal(2, tour)
+        End Using
+    End Sub
+
+End Class

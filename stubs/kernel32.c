@@ -11,15 +11,15 @@ int GetPrivateProfileStringA(const char *section, const char *key, const char *d
     char entry[1024];
     dictionary *ini = access(file, R_OK) == 0 ? iniparser_load(file) : NULL;
     const char *value = def ? def : "";
-    int n;
+    int n = 0;
 
     snprintf(entry, sizeof entry, "%s:%s", section, key);
     if (ini)
         value = iniparser_getstring(ini, entry, value);
-    n = size > 0 ? (int)strlen(value) : 0;
-    if (n > size - 1)
-        n = size - 1;
     if (size > 0) {
+        n = (int)strlen(value);
+        if (n > size - 1)
+            n = size - 1;
         memcpy(buffer, value, n);
         buffer[n] = '\0';
     }

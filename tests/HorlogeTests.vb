@@ -1,7 +1,7 @@
 Public Class HorlogeTests
 
     Private Shared Sub Tic(ByVal fenetre As Form1, ByVal fois As Integer)
-        For fois = fois To 1 Step -1
+        For seconde As Integer = 1 To fois
             Appelle(fenetre.Timer1, "OnTick", EventArgs.Empty)
         Next
     End Sub

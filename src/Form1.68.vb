@@ -305,7 +305,7 @@ Partial Public Class Form1
 
     Private Sub chronometre_mouseUpEvent(ByVal sender As System.Object, ByVal e As AxTransPicture.__TransPictureCtl_MouseUpEvent) Handles chronometre.MouseUpEvent
 
-        ' ShowDialog blocks until the dialog closes. A form shown this way is hidden rather than
+        ' ShowDialog blocks until the dialog closes. A modal dialog that closes is only hidden, not
         ' disposed, so selecttime keeps its text for Timer1_Tick.
         a.ShowDialog()
 
@@ -469,6 +469,9 @@ Partial Public Class Form1
         Timer1.Enabled = False
 
         d.ShowDialog()
+        ' Not every host raises Activated once the dialog closes; the debut guard starts the new
+        ' game only once.
+        Form1_Activated(Me, e)
     End Sub
 
     Private Sub boutonon_KeyUpEvent(ByVal sender As System.Object, ByVal e As AxTransPicture.__TransPictureCtl_KeyUpEvent) Handles boutonon.KeyUpEvent

@@ -14,7 +14,7 @@ Partial Public Class aide
         ' All four handlers run the same steps in the same order, so a change to one belongs in
         ' all of them.
         debut = 1
-        d.Hide()
+        d.Close()
 
         ' The text has to be set before ShowDialog, because that call blocks until the window
         ' closes and anything set later is not seen while it is open.
@@ -28,7 +28,7 @@ Partial Public Class aide
     ''' </summary>
     Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         debut = 1
-        d.Hide()
+        d.Close()
 
         ' ChrW(&HA0) is a no-break space, as French puts before a colon; it keeps the colon from
         ' wrapping away from the word before it.
@@ -41,7 +41,7 @@ Partial Public Class aide
     ''' </summary>
     Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         debut = 1
-        d.Hide()
+        d.Close()
 
         f.Label1.Text = "Die Spielregel: - Das Spiel dieses spielt einzig gegen den Rechner oder an 2 Spielern. - das Ziel des Spiels besteht darin, all Ihre roten oder blauen Kugeln des anderen notierten des Tabletts so schnell wie möglich übergehen zu lassen. - Um dies zu machen, mit cliquer auf dem linken Knopf der Maus auf einer von Ihren Kugeln zu beginnen, um es in den Drehkreuzen vorrücken zu lassen. - Danach, um weiter zu gehen cliquer mit dem linken Knopf der Maus auf einem Drehkreuz, um es zu doite und inversément drehen zu lassen. - Um gegen den Rechner zu spielen cliquer unter dem smiley, das einzig ist und unter dem 2 smiley, um an 2 zu spielen. - Es gibt 2 Schwierigkeitsniveaus im geraden Teil des Spiels er 2 dort Stangen roter die größte rote Stange ist das härteste Niveau. - Vor einem Grenzzeit für Tag, wenn diese Zeit überschritten ist, Ihnen Ihre Umdrehung überzugehen. Um die Dauer zu ändern cliquer auf der Uhr. - Gutes Spiel. "
         f.ShowDialog()
@@ -52,7 +52,7 @@ Partial Public Class aide
     ''' </summary>
     Private Sub PictureBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         debut = 1
-        d.Hide()
+        d.Close()
 
         f.Label1.Text = "The rule of the game: - play this cheek only against the computer or with 2 players. - the goal of the play is to make as soon as possible pass all your red or blue balls of the other with dimensions of the plate. - With this intention, starting by clicking on the left button of the mouse on one of your balls to advance it in the swivels. - Then, to go further, to click with the left button of the mouse on a swivel to make it turn to doite and inversément. - to play against the computer to click under the smiley which is alone and the 2 smiley to play 2. - There are 2 levels of difficulties, in the right part of the red play it y 2 bars, the red bar largest east the hardest level. - time limits ago for day, if this time is exceeded, you to pass your turn. To change the duration, to click on the clock. - Good play. "
         f.ShowDialog()

@@ -9,7 +9,7 @@ Partial Public Class aidetout
     End Sub
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         debut = 1
-        ' Hiding keeps the form undisposed, so it can be shown again.
-        Me.Hide()
+        ' A modal dialog that closes is only hidden, not disposed, so it can be shown again.
+        Me.Close()
     End Sub
 End Class

@@ -1,26 +1,36 @@
 Public Class AideTests
 
     <Fact>
-    Public Sub LImageDAideArreteLHorlogeEtOuvreLeChoixDeLangue()
+    Public Sub LAideArreteLHorlogePuisRendLePlateauAUneNouvellePartie()
         Using fenetre = Ouvre()
             fenetre.Timer1.Enabled = True
-            Dim languesaffichees = False
-            Ensuite(Sub()
-                        languesaffichees = d.Visible
-                        Ensuite(Sub() f.Button1.PerformClick())
-                        Appelle(d.PictureBox1, "OnClick", EventArgs.Empty)
-                    End Sub)
-            Appelle(fenetre.aide, "OnClick", EventArgs.Empty)
-            Assert.True(languesaffichees)
-            Assert.False(fenetre.Timer1.Enabled)
-            Assert.False(d.Visible)
-            Assert.False(f.Visible)
-            Assert.Equal(1, debut)
-            ' Back on the board, the form's activation starts a new game.
             Lache(fenetre.bouler1)
-            Appelle(fenetre, "OnActivated", EventArgs.Empty)
-            Assert.Equal(528, fenetre.bouler1.Top)
-            Assert.Equal(0, debut)
+            Assert.Equal(496, fenetre.bouler1.Top)
+            ' The second time shows that help opens again after its first use.
+            For fois As Integer = 1 To 2
+                Dim languesaffichees = False
+                Dim horlogearretee = False
+                Dim regle As String = Nothing
+                Ensuite(Sub()
+                            languesaffichees = d.Visible
+                            horlogearretee = Not fenetre.Timer1.Enabled
+                            Ensuite(Sub()
+                                        regle = f.Label1.Text
+                                        f.Button1.PerformClick()
+                                    End Sub)
+                            Appelle(d.PictureBox1, "OnClick", EventArgs.Empty)
+                        End Sub)
+                Appelle(fenetre.aide, "OnClick", EventArgs.Empty)
+                Assert.True(languesaffichees)
+                Assert.True(horlogearretee)
+                Assert.StartsWith("La règle du jeu", regle)
+                Assert.False(d.Visible)
+                Assert.False(f.Visible)
+                Assert.True(fenetre.Enabled)
+                Assert.Equal(528, fenetre.bouler1.Top)
+                Assert.Equal(0, debut)
+                Assert.True(fenetre.Timer1.Enabled)
+            Next
         End Using
     End Sub
 
@@ -33,11 +43,15 @@ Public Class AideTests
         Dim regle As String = Nothing
         debut = 0
         Ensuite(Sub()
-                    regle = f.Label1.Text
-                    f.Button1.PerformClick()
+                    Ensuite(Sub()
+                                regle = f.Label1.Text
+                                f.Button1.PerformClick()
+                            End Sub)
+                    Appelle(d.Controls(image), "OnClick", EventArgs.Empty)
                 End Sub)
-        Appelle(d.Controls(image), "OnClick", EventArgs.Empty)
+        d.ShowDialog()
         Assert.StartsWith(debutdutexte, regle)
+        Assert.False(d.Visible)
         Assert.False(f.Visible)
         Assert.Equal(1, debut)
     End Sub

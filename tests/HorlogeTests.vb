@@ -50,14 +50,18 @@ Public Class HorlogeTests
     <Fact>
     Public Sub LeDialogueDeLHorlogeEnregistreLesSecondesChoisies()
         Using fenetre = Ouvre()
-            valtimer1 = 2
-            Ensuite(Sub()
-                        a.selecttime.Text = "5"
-                        a.Button1.PerformClick()
-                    End Sub)
-            Lache(fenetre.chronometre)
-            Assert.False(a.Visible)
-            Assert.Equal("5", lireINI("temps", "temps"))
+            ' Opened twice in a row: each time the board takes clicks again afterwards.
+            For Each secondes In {"7", "5"}
+                valtimer1 = 2
+                Ensuite(Sub()
+                            a.selecttime.Text = secondes
+                            a.Button1.PerformClick()
+                        End Sub)
+                Lache(fenetre.chronometre)
+                Assert.False(a.Visible)
+                Assert.True(fenetre.Enabled)
+                Assert.Equal(secondes, lireINI("temps", "temps"))
+            Next
             Assert.Equal(0, valtimer1)
             Tic(fenetre, 4)
             Assert.Equal(1, tour)

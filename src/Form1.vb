@@ -108,5 +108,5 @@ Partial Public Class Form1
     ''' Sleep suspends the calling thread. Called from the UI thread, the form stops repainting and
     ''' no Timer1 ticks or clicks are handled until it returns.
     ''' </summary>
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 End Class

@@ -105,7 +105,7 @@ Module Module2
     Public myvalue14 As Integer
     Public Nombremyvalue As Integer
     Public Sub JouerUnWav(ByVal Fichier As String)
-        Dim Commande As String = "play " & Fichier
+        Dim Commande As String = "play """ & Fichier & """"
         mciExecute(Commande)
     End Sub
 
@@ -117,15 +117,15 @@ Module Module2
     ''' </summary>
     Public Const SND_LOOP = &H8
     Public Const SND_PURGE = &H40       '  purge non-static sounds for threa
-    Public Declare Function mciExecute Lib "winmm.dll" (ByVal lpstrCommand As String) As Long
+    Public Declare Function mciExecute Lib "winmm.dll" (ByVal lpstrCommand As String) As Integer
     Public Declare Function mciSendString Lib "winmm.dll" _
     Alias "mciSendStringA" _
          (ByVal lpstrCommand As String, _
           ByVal lpstrReturnString As String, _
-          ByVal uReturnLength As Long, _
-          ByVal hwndCallback As Long) As Long
+          ByVal uReturnLength As Integer, _
+          ByVal hwndCallback As IntPtr) As Integer
     Public Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" _
-        (ByVal lpszSoundName As String, ByVal uFlags As Long) As Long
+        (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
     Public tour As Integer
     Public passe As Integer
     Public passetour As Integer

@@ -54,14 +54,14 @@ Partial Public Class Form1
 		
 		'Changement de direction
 		
-		valtimer1 = 0
-		' Joining "0" with the counter gives "00" here, because valtimer1 was just set to 0.
-		sec = ("0" + valtimer1.ToString)
 		
 		'tour d'un seul premier chargement
 		If tour = 1 Then
             'on cherche s'il y a une bouler serree contre elle meme
             If ((bouler1.Location.X = 36) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 132) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 228) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 324) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 420) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 516) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 612) And (bouler1.Location.Y = 528)) Then
+                valtimer1 = 0
+                ' Joining "0" with the counter gives "00" here, because valtimer1 was just set to 0.
+                sec = ("0" + valtimer1.ToString)
                 ' reperage de la collone ou est la bouler rouge
 				
 				'on bouge les boulv en dessous d' un cran
@@ -98,8 +98,7 @@ Partial Public Class Form1
                 Next i
 				
                 ' The turn passes to green only when bouler1 started on the bottom row of one of
-                ' the seven columns. Otherwise tour stays 1 and only the timer reset above has
-                ' happened.
+                ' the seven columns. Otherwise tour stays 1 and the timer keeps running.
                 tour = 2
                 ' The indicators swap so that the green disc now shows as the side to play.
                 boulerouge.Visible = False

@@ -24,14 +24,14 @@ Partial Public Class Form1
         ElseIf bouler2.Left = 612 And bouler2.Top = 528 And (boulev1.Left = 612 And boulev1.Top = 496 Or boulev2.Left = 612 And boulev2.Top = 496 Or boulev3.Left = 612 And boulev3.Top = 496 Or boulev4.Left = 612 And boulev4.Top = 496 Or boulev5.Left = 612 And boulev5.Top = 496 Or boulev6.Left = 612 And boulev6.Top = 496 Or boulev7.Left = 612 And boulev7.Top = 496 Or boulev8.Left = 612 And boulev8.Top = 496 Or boulev9.Left = 612 And boulev9.Top = 496 Or boulev10.Left = 612 And boulev10.Top = 496 Or boulev11.Left = 612 And boulev11.Top = 496 Or boulev12.Left = 612 And boulev12.Top = 496 Or boulev13.Left = 612 And boulev13.Top = 496 Or boulev14.Left = 612 And boulev14.Top = 496 Or bouler1.Left = 612 And bouler1.Top = 496 Or bouler2.Left = 612 And bouler2.Top = 496 Or bouler3.Left = 612 And bouler3.Top = 496 Or bouler4.Left = 612 And bouler4.Top = 496 Or bouler5.Left = 612 And bouler5.Top = 496 Or bouler6.Left = 612 And bouler6.Top = 496 Or bouler7.Left = 612 And bouler7.Top = 496 Or bouler8.Left = 612 And bouler8.Top = 496 Or bouler9.Left = 612 And bouler9.Top = 496 Or bouler10.Left = 612 And bouler10.Top = 496 Or bouler11.Left = 612 And bouler11.Top = 496 Or bouler12.Left = 612 And bouler12.Top = 496 Or bouler13.Left = 612 And bouler13.Top = 496 Or bouler14.Left = 612 And bouler14.Top = 496) Then
             Exit Sub
         End If
-        valtimer1 = 0
-        ' With valtimer1 at zero this gives "00", which keeps the seconds text two digits wide.
-        sec = "0" & valtimer1.ToString
         ' The rest of the release is ignored unless tour is 1.
         If tour = 1 Then
             ' A ball released anywhere other than row 528 at one of the seven column positions
-            ' does nothing. The timer is still reset above, but the turn stays with red.
+            ' does nothing: the timer keeps running and the turn stays with red.
             If bouler2.Location.X = 132 And bouler2.Location.Y = 528 Or bouler2.Location.X = 36 And bouler2.Location.Y = 528 Or bouler2.Location.X = 228 And bouler2.Location.Y = 528 Or bouler2.Location.X = 324 And bouler2.Location.Y = 528 Or bouler2.Location.X = 420 And bouler2.Location.Y = 528 Or bouler2.Location.X = 516 And bouler2.Location.Y = 528 Or bouler2.Location.X = 612 And bouler2.Location.Y = 528 Then
+                valtimer1 = 0
+                ' With valtimer1 at zero this gives "00", which keeps the seconds text two digits wide.
+                sec = "0" & valtimer1.ToString
                 ' Top steps from 528 down to 496, which is 33 assignments in one pass with no
                 ' pause between them. Bringing the ball to front on each step keeps it drawn over
                 ' neighbouring balls.

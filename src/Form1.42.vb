@@ -23,12 +23,8 @@ Partial Public Class Form1
 
         Else
 
-            ' The Else branch is also reached when ball 3 is not on the bottom row at all. This
-            ' reset comes before the turn check, so it runs on any release that is not blocked,
-            ' even on green's turn.
-            valtimer1 = 0
-            ' With the counter at zero this gives "00".
-            sec = "0" & valtimer1.ToString
+            ' The Else branch is also reached when ball 3 is not on the bottom row at all. The
+            ' timer is reset below only when the ball moves.
 
             ' Only red's turn (1) moves the ball; on any other value nothing else in this handler
             ' changes.
@@ -38,6 +34,9 @@ Partial Public Class Form1
                     ' Guard needed because the Else branch also catches positions off the bottom
                     ' row. Without it, ball 3 could be lifted from anywhere.
                     If (.Location.X = 132 And .Location.Y = 528) Or (.Location.X = 36 And .Location.Y = 528) Or (.Location.X = 228 And .Location.Y = 528) Or (.Location.X = 324 And .Location.Y = 528) Or (.Location.X = 420 And .Location.Y = 528) Or (.Location.X = 516 And .Location.Y = 528) Or (.Location.X = 612 And .Location.Y = 528) Then
+                        valtimer1 = 0
+                        ' With the counter at zero this gives "00".
+                        sec = "0" & valtimer1.ToString
 
                         ' Raises the ball one pixel per step, 33 steps in all, from Top 528 to
                         ' 496. That is one row of 32 pixels, into the slot checked above.

@@ -25,15 +25,13 @@ Partial Public Class Form1
         ElseIf ((bouler5.Left = 612 And bouler5.Top = 528) And (boulev1.Left = 612 And boulev1.Top = 496 Or boulev2.Left = 612 And boulev2.Top = 496 Or boulev3.Left = 612 And boulev3.Top = 496 Or boulev4.Left = 612 And boulev4.Top = 496 Or boulev5.Left = 612 And boulev5.Top = 496 Or boulev6.Left = 612 And boulev6.Top = 496 Or boulev7.Left = 612 And boulev7.Top = 496 Or boulev8.Left = 612 And boulev8.Top = 496 Or boulev9.Left = 612 And boulev9.Top = 496 Or boulev10.Left = 612 And boulev10.Top = 496 Or boulev11.Left = 612 And boulev11.Top = 496 Or boulev12.Left = 612 And boulev12.Top = 496 Or boulev13.Left = 612 And boulev13.Top = 496 Or boulev14.Left = 612 And boulev14.Top = 496 Or bouler1.Left = 612 And bouler1.Top = 496 Or bouler2.Left = 612 And bouler2.Top = 496 Or bouler3.Left = 612 And bouler3.Top = 496 Or bouler4.Left = 612 And bouler4.Top = 496 Or bouler5.Left = 612 And bouler5.Top = 496 Or bouler6.Left = 612 And bouler6.Top = 496 Or bouler7.Left = 612 And bouler7.Top = 496 Or bouler8.Left = 612 And bouler8.Top = 496 Or bouler9.Left = 612 And bouler9.Top = 496 Or bouler10.Left = 612 And bouler10.Top = 496 Or bouler11.Left = 612 And bouler11.Top = 496 Or bouler12.Left = 612 And bouler12.Top = 496 Or bouler13.Left = 612 And bouler13.Top = 496 Or bouler14.Left = 612 And bouler14.Top = 496)) Then
 
         Else
-            ' This reset happens before the turn and row checks. Any release that is not blocked
-            ' clears the timer, even when no move follows.
-            valtimer1 = 0
-            ' With valtimer1 at 0 this gives "00", a two-digit value.
-            sec = "0" & valtimer1.ToString
             If tour = 1 Then
                 ' Needed because the Else branch above also catches positions that are off the
                 ' bottom row or outside the listed columns. Those must not move.
                 If ((bouler5.Location.X = 132 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 36 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 228 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 324 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 420 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 516 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 612 And bouler5.Location.Y = 528)) Then
+                    valtimer1 = 0
+                    ' With valtimer1 at 0 this gives "00", a two-digit value.
+                    sec = "0" & valtimer1.ToString
                     ' VB evaluates the loop bounds once, so changing Top inside the loop does not
                     ' move the end point. Starting from 528, this takes 33 steps and ends at Top
                     ' 496, the cell the guard found free.

@@ -40,9 +40,6 @@ Partial Public Class Form1
 
 
         ' This runs on every release that passes the blocking checks, before the turn is checked.
-        valtimer1 = 0
-        ' The leading zero gives a two-character string, so 0 becomes "00".
-        sec = "0" & valtimer1.ToString
         ' Only red's turn moves the piece. On green's turn the release has no further effect.
         If tour = 1 Then
 
@@ -50,6 +47,9 @@ Partial Public Class Form1
             ' Location.X and Location.Y are the same values as Left and Top. A piece released
             ' anywhere other than the starting row doesn't move and the turn doesn't pass.
             If bouler7.Location.X = 132 And bouler7.Location.Y = 528 Or bouler7.Location.X = 36 And bouler7.Location.Y = 528 Or bouler7.Location.X = 228 And bouler7.Location.Y = 528 Or bouler7.Location.X = 324 And bouler7.Location.Y = 528 Or bouler7.Location.X = 420 And bouler7.Location.Y = 528 Or bouler7.Location.X = 516 And bouler7.Location.Y = 528 Or bouler7.Location.X = 612 And bouler7.Location.Y = 528 Then
+                valtimer1 = 0
+                ' The leading zero gives a two-character string, so 0 becomes "00".
+                sec = "0" & valtimer1.ToString
 
                 ' Moves up one pixel at a time, from 528 to 496, which is 33 assignments including
                 ' both ends. It stops exactly on the square the blocking checks tested.

@@ -219,14 +219,7 @@ Partial Public Class Form1
             ' test in the turn block below, or the ball would move into an occupied cell.
             Exit Sub
         End If
-        ' This reset runs on every release that is not blocked, even when it is not red's turn or
-        ' bouler9 is off the bottom row.
-        valtimer1 = 0
-        ' With valtimer1 at 0 the string is "00", so sec becomes 0. The leading "0" keeps the
-        ' string non-empty for CInt.
-        sec = CInt("0" & valtimer1.ToString)
-        ' A value of 1 means red's turn. On any other value the release changes nothing beyond the
-        ' timer reset above.
+        ' A value of 1 means red's turn. On any other value the release changes nothing.
         If tour = 1 Then
             ' The ball only moves from one of the seven bottom-row cells. A release anywhere else,
             ' for example after a drag off the grid, leaves it in place and keeps the turn with
@@ -237,6 +230,10 @@ Partial Public Class Form1
             Or bouler9.Location.X = 420 And bouler9.Location.Y = 528 _
             Or bouler9.Location.X = 516 And bouler9.Location.Y = 528 _
             Or bouler9.Location.X = 612 And bouler9.Location.Y = 528 Then
+                valtimer1 = 0
+                ' With valtimer1 at 0 the string is "00", so sec becomes 0. The leading "0" keeps the
+                ' string non-empty for CInt.
+                sec = CInt("0" & valtimer1.ToString)
                 ' Runs from Top down to Top - 32 inclusive, which is 33 steps from 528 to 496. The
                 ' ball ends exactly on the row above, where the blocked-cell tests of other balls
                 ' expect it.

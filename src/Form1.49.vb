@@ -34,16 +34,14 @@ Partial Public Class Form1
         Else
 
 
-            ' This reset runs for every release that gets past the blocking checks. It happens
-            ' before the turn and position tests, so it also runs when tour is not 1 or the ball
-            ' is not in the bottom row. sec becomes "00".
-            valtimer1 = 0
-            sec = "0" & valtimer1.ToString
             If tour = 1 Then
                 ' Location.X and Location.Y carry the same values as Left and Top. The ball moves
                 ' only from the bottom row, in one of the seven columns. A ball already raised, or
                 ' lying anywhere else, is ignored.
                 If bouler10.Location.X = 132 And bouler10.Location.Y = 528 Or bouler10.Location.X = 36 And bouler10.Location.Y = 528 Or bouler10.Location.X = 228 And bouler10.Location.Y = 528 Or bouler10.Location.X = 324 And bouler10.Location.Y = 528 Or bouler10.Location.X = 420 And bouler10.Location.Y = 528 Or bouler10.Location.X = 516 And bouler10.Location.Y = 528 Or bouler10.Location.X = 612 And bouler10.Location.Y = 528 Then
+                    valtimer1 = 0
+                    ' sec becomes "00".
+                    sec = "0" & valtimer1.ToString
 
 
                     Dim ii As Integer

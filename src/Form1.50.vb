@@ -44,15 +44,13 @@ Partial Public Class Form1
         If (bouler11.Left = 612 And bouler11.Top = 528 And (boulev1.Left = 612 And boulev1.Top = 496 Or boulev2.Left = 612 And boulev2.Top = 496 Or boulev3.Left = 612 And boulev3.Top = 496 Or boulev4.Left = 612 And boulev4.Top = 496 Or boulev5.Left = 612 And boulev5.Top = 496 Or boulev6.Left = 612 And boulev6.Top = 496 Or boulev7.Left = 612 And boulev7.Top = 496 Or boulev8.Left = 612 And boulev8.Top = 496 Or boulev9.Left = 612 And boulev9.Top = 496 Or boulev10.Left = 612 And boulev10.Top = 496 Or boulev11.Left = 612 And boulev11.Top = 496 Or boulev12.Left = 612 And boulev12.Top = 496 Or boulev13.Left = 612 And boulev13.Top = 496 Or boulev14.Left = 612 And boulev14.Top = 496 Or bouler1.Left = 612 And bouler1.Top = 496 Or bouler2.Left = 612 And bouler2.Top = 496 Or bouler3.Left = 612 And bouler3.Top = 496 Or bouler4.Left = 612 And bouler4.Top = 496 Or bouler5.Left = 612 And bouler5.Top = 496 Or bouler6.Left = 612 And bouler6.Top = 496 Or bouler7.Left = 612 And bouler7.Top = 496 Or bouler8.Left = 612 And bouler8.Top = 496 Or bouler9.Left = 612 And bouler9.Top = 496 Or bouler10.Left = 612 And bouler10.Top = 496 Or bouler11.Left = 612 And bouler11.Top = 496 Or bouler12.Left = 612 And bouler12.Top = 496 Or bouler13.Left = 612 And bouler13.Top = 496 Or bouler14.Left = 612 And bouler14.Top = 496)) Then
             Exit Sub
         End If
-        ' Only releases that pass the guards above reach this reset, so a blocked release leaves
-        ' the timer values as they were. The reset also runs when it is not red's turn. For
-        ' example, "0" & 0 gives "00", which converts to 0.
-        valtimer1 = 0
-        sec = CType("0" & valtimer1, Integer)
         If tour = 1 Then
             ' This test repeats the seven bottom-slot positions from the guards. A release
-            ' anywhere else changes nothing but the timer.
+            ' anywhere else changes nothing.
             If bouler11.Location.X = 132 And bouler11.Location.Y = 528 Or bouler11.Location.X = 36 And bouler11.Location.Y = 528 Or bouler11.Location.X = 228 And bouler11.Location.Y = 528 Or bouler11.Location.X = 324 And bouler11.Location.Y = 528 Or bouler11.Location.X = 420 And bouler11.Location.Y = 528 Or bouler11.Location.X = 516 And bouler11.Location.Y = 528 Or bouler11.Location.X = 612 And bouler11.Location.Y = 528 Then
+                valtimer1 = 0
+                ' "0" & 0 gives "00", which converts to 0.
+                sec = CType("0" & valtimer1, Integer)
                 ' The loop bounds are evaluated once, so changing Top inside the loop does not
                 ' move the end point. From 528 the piece steps one pixel at a time through 33
                 ' values and ends exactly on 496. That is the position the guards test for the

@@ -25,11 +25,6 @@ Partial Public Class Form1
         ElseIf bouler12.Left = 612 And bouler12.Top = 528 And (boulev1.Left = 612 And boulev1.Top = 496 Or boulev2.Left = 612 And boulev2.Top = 496 Or boulev3.Left = 612 And boulev3.Top = 496 Or boulev4.Left = 612 And boulev4.Top = 496 Or boulev5.Left = 612 And boulev5.Top = 496 Or boulev6.Left = 612 And boulev6.Top = 496 Or boulev7.Left = 612 And boulev7.Top = 496 Or boulev8.Left = 612 And boulev8.Top = 496 Or boulev9.Left = 612 And boulev9.Top = 496 Or boulev10.Left = 612 And boulev10.Top = 496 Or boulev11.Left = 612 And boulev11.Top = 496 Or boulev12.Left = 612 And boulev12.Top = 496 Or boulev13.Left = 612 And boulev13.Top = 496 Or boulev14.Left = 612 And boulev14.Top = 496 Or bouler1.Left = 612 And bouler1.Top = 496 Or bouler2.Left = 612 And bouler2.Top = 496 Or bouler3.Left = 612 And bouler3.Top = 496 Or bouler4.Left = 612 And bouler4.Top = 496 Or bouler5.Left = 612 And bouler5.Top = 496 Or bouler6.Left = 612 And bouler6.Top = 496 Or bouler7.Left = 612 And bouler7.Top = 496 Or bouler8.Left = 612 And bouler8.Top = 496 Or bouler9.Left = 612 And bouler9.Top = 496 Or bouler10.Left = 612 And bouler10.Top = 496 Or bouler11.Left = 612 And bouler11.Top = 496 Or bouler12.Left = 612 And bouler12.Top = 496 Or bouler13.Left = 612 And bouler13.Top = 496 Or bouler14.Left = 612 And bouler14.Top = 496) Then
             Exit Sub
         Else
-            ' Both values are reset only when this ball is allowed to try a move. The
-            ' blocked-column branches above exit before this point.
-            valtimer1 = 0
-            ' Here valtimer1 is 0, so the string is "00" and sec becomes 0.
-            sec = CInt("0" & valtimer1.ToString)
             ' A red ball moves only on red's turn (tour = 1). Releasing it at any other time does
             ' nothing.
             If tour = 1 Then
@@ -37,6 +32,9 @@ Partial Public Class Form1
                 ' to 496, fails every column test above and reaches this branch. This check keeps
                 ' it from climbing a second time.
                 If bouler12.Location.X = 132 And bouler12.Location.Y = 528 Or bouler12.Location.X = 36 And bouler12.Location.Y = 528 Or bouler12.Location.X = 228 And bouler12.Location.Y = 528 Or bouler12.Location.X = 324 And bouler12.Location.Y = 528 Or bouler12.Location.X = 420 And bouler12.Location.Y = 528 Or bouler12.Location.X = 516 And bouler12.Location.Y = 528 Or bouler12.Location.X = 612 And bouler12.Location.Y = 528 Then
+                    valtimer1 = 0
+                    ' Here valtimer1 is 0, so the string is "00" and sec becomes 0.
+                    sec = CInt("0" & valtimer1.ToString)
                     ' The loop bounds are fixed when the loop starts, so moving Top inside the
                     ' loop does not shift the range. From 528 the loop runs 33 steps and ends at
                     ' 496, which is one slot up.

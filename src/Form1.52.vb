@@ -23,12 +23,7 @@ Partial Class Form1
 
         Else
             ' This branch is reached by every release that is not blocked by an occupied square
-            ' above. That includes releases off the bottom row and releases outside red's turn, so
-            ' the timer restarts even when no move follows.
-            valtimer1 = 0
-            ' Since valtimer1 was just set to 0, sec always becomes "00" here. The leading "0"
-            ' pads the single digit.
-            sec = "0" & valtimer1.ToString
+            ' above. That includes releases off the bottom row and releases outside red's turn.
             ' The move is taken only while tour is 1. Once it is taken, tour becomes 2, so the
             ' handler cannot act twice in a row until something sets tour back to 1.
             If tour = 1 Then
@@ -36,6 +31,10 @@ Partial Class Form1
                 ' reached when the ball is not on any bottom-row spot. Only a release exactly on
                 ' one of them counts as a move.
                 If (bouler13.Location.X = 132 And bouler13.Location.Y = 528 Or bouler13.Location.X = 36 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 228 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 324 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 420 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 516 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 612 And bouler13.Location.Y = 528) Then
+                    valtimer1 = 0
+                    ' Since valtimer1 was just set to 0, sec always becomes "00" here. The leading "0"
+                    ' pads the single digit.
+                    sec = "0" & valtimer1.ToString
                     ' The loop runs 33 times, from 528 down to 496 inclusive. It ends with
                     ' bouler13 exactly 32 pixels higher, on the row the occupancy test above
                     ' checks. Moving one pixel per step shows the ball sliding up rather than

@@ -41,17 +41,15 @@ Or (boulev8.Left = 612 And boulev8.Top = 496) Or (boulev9.Left = 612 And boulev9
 Or (bouler1.Left = 612 And bouler1.Top = 496) Or (bouler2.Left = 612 And bouler2.Top = 496) Or (bouler3.Left = 612 And bouler3.Top = 496) Or (bouler4.Left = 612 And bouler4.Top = 496) Or (bouler5.Left = 612 And bouler5.Top = 496) Or (bouler6.Left = 612 And bouler6.Top = 496) Or (bouler7.Left = 612 And bouler7.Top = 496) _
 Or (bouler8.Left = 612 And bouler8.Top = 496) Or (bouler9.Left = 612 And bouler9.Top = 496) Or (bouler10.Left = 612 And bouler10.Top = 496) Or (bouler11.Left = 612 And bouler11.Top = 496) Or (bouler12.Left = 612 And bouler12.Top = 496) Or (bouler13.Left = 612 And bouler13.Top = 496) Or (bouler14.Left = 612 And bouler14.Top = 496)) Then
         Else
-            ' This reset runs whenever the column is not blocked, even when tour is not 1 and no
-            ' move follows.
-            valtimer1 = 0
-            ' With valtimer1 = 0 this gives sec = "00".
-            sec = "0" + valtimer1.ToString()
             ' Outside red's turn, nothing below runs.
             If tour = 1 Then
                 ' And binds tighter than Or in VB, so the unbracketed pairs still match each X
                 ' with its own Y. Only the bottom row of the seven columns qualifies, so a ball
                 ' already raised cannot move again.
                 If ((bouler14.Location.X = 132) And (bouler14.Location.Y = 528)) Or (bouler14.Location.X = 36 And bouler14.Location.Y = 528) Or bouler14.Location.X = 228 And bouler14.Location.Y = 528 Or bouler14.Location.X = 324 And bouler14.Location.Y = 528 Or bouler14.Location.X = 420 And bouler14.Location.Y = 528 Or bouler14.Location.X = 516 And bouler14.Location.Y = 528 Or bouler14.Location.X = 612 And bouler14.Location.Y = 528 Then
+                    valtimer1 = 0
+                    ' With valtimer1 = 0 this gives sec = "00".
+                    sec = "0" + valtimer1.ToString()
                     ' The For bounds are evaluated once, before the body changes Top. Starting
                     ' from 528, i runs 528 down to 496, which is 33 steps. It ends exactly one row
                     ' up at Top = 496, the value the blocking test checks.

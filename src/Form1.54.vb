@@ -103,11 +103,7 @@ Partial Public Class Form1
            bouler13.Top = 44 Or bouler14.Left = 612 And bouler14.Top = 44) Then
         Else
             ' Every release that no branch above refused lands here. That includes a release away
-            ' from any top slot, and a release when tour is not 2, so the timer is reset even when
-            ' no move follows.
-            valtimer1 = 0
-            ' This gives "00", a two-character display for the zeroed timer.
-            sec = "0" + valtimer1.ToString
+            ' from any top slot, and a release when tour is not 2.
             ' Only tour 2 lets this token move. Here the turn ends with tour set to 1, and the red
             ' marker is shown.
             If tour = 2 Then
@@ -116,6 +112,9 @@ Partial Public Class Form1
                 ' change are all skipped.
                 If boulev1.Location.X = 36 And boulev1.Location.Y = 12 Or boulev1.Location.X = 132 And boulev1.Location.Y = 12 Or boulev1.Location.X = 228 And boulev1.Location.Y = 12 Or boulev1.Location.X = 324 And boulev1.Location.Y = 12 Or boulev1.Location.X = 420 And _
                    boulev1.Location.Y = 12 Or boulev1.Location.X = 516 And boulev1.Location.Y = 12 Or boulev1.Location.X = 612 And boulev1.Location.Y = 12 Then
+                    valtimer1 = 0
+                    ' This gives "00", a two-character display for the zeroed timer.
+                    sec = "0" + valtimer1.ToString
                     ' The upper bound is evaluated once when the loop starts, so moving Top inside
                     ' the loop does not push it further. The token ends 32 pixels lower, going
                     ' from Top 12 to Top 44. It steps one pixel at a time so the fall is visible.

@@ -30,16 +30,13 @@ Partial Public Class Form1
         Else
 
 
-            ' The timer is reset on every release that passes the full-column checks, before the
-            ' turn is tested. This happens even when it is not green's turn.
-            valtimer1 = 0
-            ' With valtimer1 at 0 the string is "00", so sec becomes 0.
-            sec = CInt("0" & valtimer1.ToString)
-
             If tour = 2 Then
                 ' The ball must still be in the holding row above one of the seven columns.
                 ' Otherwise nothing moves and the turn stays with green.
                 If boulev2.Location.X = 132 And boulev2.Location.Y = 12 Or boulev2.Location.X = 36 And boulev2.Location.Y = 12 Or boulev2.Location.X = 228 And boulev2.Location.Y = 12 Or boulev2.Location.X = 324 And boulev2.Location.Y = 12 Or boulev2.Location.X = 420 And boulev2.Location.Y = 12 Or boulev2.Location.X = 516 And boulev2.Location.Y = 12 Or boulev2.Location.X = 612 And boulev2.Location.Y = 12 Then
+                    valtimer1 = 0
+                    ' With valtimer1 at 0 the string is "00", so sec becomes 0.
+                    sec = CInt("0" & valtimer1.ToString)
                     ' The For limit Top + 32 is evaluated once, so the ball steps one pixel at a
                     ' time from 12 down to 44, the column's top slot.
                     For i = boulev2.Top To boulev2.Top + 32

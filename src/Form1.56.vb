@@ -218,11 +218,6 @@ bouler12.Left = 612 And bouler12.Top = 44 Or
 bouler13.Left = 612 And bouler13.Top = 44 Or
 bouler14.Left = 612 And bouler14.Top = 44) Then
                                 Else
-                                    ' The timer is cleared before the turn and position checks, so
-                                    ' every release that gets this far resets it.
-                                    valtimer1 = 0
-                                    ' The string "0" & "0" gives "00", which CInt turns into 0.
-                                    sec = CInt("0" & valtimer1.ToString)
                                     ' Only green's turn (tour 2) may drop this ball. On any other
                                     ' turn the ball stays where it was released.
                                     If tour = 2 Then
@@ -231,6 +226,9 @@ bouler14.Left = 612 And bouler14.Top = 44) Then
                                         ' branches above also let through releases made away from
                                         ' the drop row.
                                         If boulev3.Location.X = 132 And boulev3.Location.Y = 12 Or boulev3.Location.X = 36 And boulev3.Location.Y = 12 Or boulev3.Location.X = 228 And boulev3.Location.Y = 12 Or boulev3.Location.X = 324 And boulev3.Location.Y = 12 Or boulev3.Location.X = 420 And boulev3.Location.Y = 12 Or boulev3.Location.X = 516 And boulev3.Location.Y = 12 Or boulev3.Location.X = 612 And boulev3.Location.Y = 12 Then
+                                            valtimer1 = 0
+                                            ' The string "0" & "0" gives "00", which CInt turns into 0.
+                                            sec = CInt("0" & valtimer1.ToString)
 
                                             ' Moves the ball one pixel at a time so the fall is
                                             ' visible. From Top 12 it ends at 44, the top cell of

@@ -25,16 +25,14 @@ Partial Public Class Form1
         ElseIf boulev4.Left = 612 And boulev4.Top = 12 And (boulev1.Left = 612 And boulev1.Top = 44 Or boulev2.Left = 612 And boulev2.Top = 44 Or boulev3.Left = 612 And boulev3.Top = 44 Or boulev4.Left = 612 And boulev4.Top = 44 Or boulev5.Left = 612 And boulev5.Top = 44 Or boulev6.Left = 612 And boulev6.Top = 44 Or boulev7.Left = 612 And boulev7.Top = 44 Or boulev8.Left = 612 And boulev8.Top = 44 Or boulev9.Left = 612 And boulev9.Top = 44 Or boulev10.Left = 612 And boulev10.Top = 44 Or boulev11.Left = 612 And boulev11.Top = 44 Or boulev12.Left = 612 And boulev12.Top = 44 Or boulev13.Left = 612 And boulev13.Top = 44 Or boulev14.Left = 612 And boulev14.Top = 44 Or bouler1.Left = 612 And bouler1.Top = 44 Or bouler2.Left = 612 And bouler2.Top = 44 Or bouler3.Left = 612 And bouler3.Top = 44 Or bouler4.Left = 612 And bouler4.Top = 44 Or bouler5.Left = 612 And bouler5.Top = 44 Or bouler6.Left = 612 And bouler6.Top = 44 Or bouler7.Left = 612 And bouler7.Top = 44 Or bouler8.Left = 612 And bouler8.Top = 44 Or bouler9.Left = 612 And bouler9.Top = 44 Or bouler10.Left = 612 And bouler10.Top = 44 Or bouler11.Left = 612 And bouler11.Top = 44 Or bouler12.Left = 612 And bouler12.Top = 44 Or bouler13.Left = 612 And bouler13.Top = 44 Or bouler14.Left = 612 And bouler14.Top = 44) Then
             Exit Sub
         Else
-            ' The timer resets on any release that did not hit a blocked column, before the turn
-            ' and slot are checked. A release elsewhere or out of turn still restarts the count.
-            valtimer1 = 0
-            ' Builds the two-digit display text; with valtimer1 at 0 this gives "00".
-            sec = "0" & valtimer1.ToString
             ' The ball moves only when tour is 2; otherwise nothing else changes.
             If tour = 2 Then
                 ' Repeats the slot test on its own, since reaching Else also covers a release that
                 ' is not over any slot.
                 If boulev4.Location.X = 132 And boulev4.Location.Y = 12 Or boulev4.Location.X = 36 And boulev4.Location.Y = 12 Or boulev4.Location.X = 228 And boulev4.Location.Y = 12 Or boulev4.Location.X = 324 And boulev4.Location.Y = 12 Or boulev4.Location.X = 420 And boulev4.Location.Y = 12 Or boulev4.Location.X = 516 And boulev4.Location.Y = 12 Or boulev4.Location.X = 612 And boulev4.Location.Y = 12 Then
+                    valtimer1 = 0
+                    ' Builds the two-digit display text; with valtimer1 at 0 this gives "00".
+                    sec = "0" & valtimer1.ToString
                     ' The upper bound is evaluated once, so the ball steps pixel by pixel from Top
                     ' 12 to 44, the same row the occupancy test checks.
                     For i = boulev4.Top To boulev4.Top + 32

@@ -127,11 +127,6 @@ Partial Public Class Form1
              Or bouler13.Left = 612 And bouler13.Top = 44 Or bouler14.Left = 612 And bouler14.Top = 44) Then
 
         Else
-            ' The timer reset sits in the Else branch. It therefore runs for any release not
-            ' blocked above, even when it is not green's turn or boulev5 is not in the top row.
-            valtimer1 = 0
-            ' With valtimer1 = 0 the string is "00", which CInt parses to 0.
-            sec = CInt("0" & valtimer1.ToString)
             ' The drop only happens when tour is 2; tour is set to 1 below once green has moved.
             If tour = 2 Then
                 ' This repeats the seven top-row positions, so a release off those exact
@@ -140,6 +135,9 @@ Partial Public Class Form1
                     Or boulev5.Location.X = 228 And boulev5.Location.Y = 12 Or boulev5.Location.X = 324 And boulev5.Location.Y = 12 _
                     Or boulev5.Location.X = 420 And boulev5.Location.Y = 12 Or boulev5.Location.X = 516 And boulev5.Location.Y = 12 _
                     Or boulev5.Location.X = 612 And boulev5.Location.Y = 12 Then
+                    valtimer1 = 0
+                    ' With valtimer1 = 0 the string is "00", which CInt parses to 0.
+                    sec = CInt("0" & valtimer1.ToString)
                     ' Moves the ball from Top 12 to Top 44 one pixel per step, 33 assignments in
                     ' all. VB evaluates the For bound once, so changing Top inside the loop does
                     ' not extend it.

@@ -21,14 +21,14 @@ Partial Public Class Form1
         ElseIf Me.boulev6.Left = 612 And Me.boulev6.Top = 12 And (Me.boulev1.Left = 612 And Me.boulev1.Top = 44 Or Me.boulev2.Left = 612 And Me.boulev2.Top = 44 Or Me.boulev3.Left = 612 And Me.boulev3.Top = 44 Or Me.boulev4.Left = 612 And Me.boulev4.Top = 44 Or Me.boulev5.Left = 612 And Me.boulev5.Top = 44 Or Me.boulev6.Left = 612 And Me.boulev6.Top = 44 Or Me.boulev7.Left = 612 And Me.boulev7.Top = 44 Or Me.boulev8.Left = 612 And Me.boulev8.Top = 44 Or Me.boulev9.Left = 612 And Me.boulev9.Top = 44 Or Me.boulev10.Left = 612 And Me.boulev10.Top = 44 Or Me.boulev11.Left = 612 And Me.boulev11.Top = 44 Or Me.boulev12.Left = 612 And Me.boulev12.Top = 44 Or Me.boulev13.Left = 612 And Me.boulev13.Top = 44 Or Me.boulev14.Left = 612 And Me.boulev14.Top = 44 Or Me.bouler1.Left = 612 And Me.bouler1.Top = 44 Or Me.bouler2.Left = 612 And Me.bouler2.Top = 44 Or Me.bouler3.Left = 612 And Me.bouler3.Top = 44 Or Me.bouler4.Left = 612 And Me.bouler4.Top = 44 Or Me.bouler5.Left = 612 And Me.bouler5.Top = 44 Or Me.bouler6.Left = 612 And Me.bouler6.Top = 44 Or Me.bouler7.Left = 612 And Me.bouler7.Top = 44 Or Me.bouler8.Left = 612 And Me.bouler8.Top = 44 Or Me.bouler9.Left = 612 And Me.bouler9.Top = 44 Or Me.bouler10.Left = 612 And Me.bouler10.Top = 44 Or Me.bouler11.Left = 612 And Me.bouler11.Top = 44 Or Me.bouler12.Left = 612 And Me.bouler12.Top = 44 Or Me.bouler13.Left = 612 And Me.bouler13.Top = 44 Or Me.bouler14.Left = 612 And Me.bouler14.Top = 44) Then
         Else
             ' Reached when the ball is not over an occupied column, including when it is not in
-            ' the top row at all, so the timer resets in that case too.
-            valtimer1 = 0
-            ' With valtimer1 just set to 0, sec becomes "00".
-            sec = "0" & valtimer1.ToString
+            ' the top row at all.
             If tour = 2 Then
                 ' The checks above only rule out occupied columns. This test is what restricts the
                 ' drop to a ball resting in the top row over one of the seven columns.
                 If Me.boulev6.Location.X = 132 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 36 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 228 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 324 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 420 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 516 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 612 And Me.boulev6.Location.Y = 12 Then
+                    valtimer1 = 0
+                    ' With valtimer1 just set to 0, sec becomes "00".
+                    sec = "0" & valtimer1.ToString
                     ' The end value is fixed when the loop starts, so moving Top inside the loop
                     ' does not extend it. Starting from Top 12, the ball steps one pixel at a time
                     ' and stops at 44, the row the checks above test for.

@@ -2,8 +2,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' This runs when the green ball boulev9 is released. If the slot below its column is free, it
-    ''' resets the timer and, on green's turn, drops the ball one row and passes the turn to red. If
+    ''' This runs when the green ball boulev9 is released. If the slot below its column is free, on
+    ''' green's turn it resets the timer, drops the ball one row and passes the turn to red. If
     ''' the slot is taken, nothing changes at all.
     ''' </summary>
     Private Sub boulev9_mouseUpEvent(sender As Object, e As AxTransPicture.__TransPictureCtl_MouseUpEvent) Handles boulev9.MouseUpEvent
@@ -16,8 +16,8 @@ Partial Public Class Form1
         ' slot below it.
         b16 = (boulev9.Left = 36 And boulev9.Top = 12 And (boulev1.Left = 36 And boulev1.Top = 44 Or boulev2.Left = 36 And
          boulev2.Top = 44 Or boulev3.Left = 36 And boulev3.Top = 44 Or boulev4.Left = 36 And boulev4.Top = 44 Or boulev5.Left = 36 And
-         boulev5.Top = 44 Or boulev6.Left = 36 And boulev6.Top = 44 Or boulev9.Left = 36 And boulev9.Top = 44 Or boulev9.Left = 36 And
-         boulev9.Top = 44 Or boulev9.Left = 36 And boulev9.Top = 44 Or boulev10.Left = 36 And boulev10.Top = 44 Or boulev11.Left = 36 And
+         boulev5.Top = 44 Or boulev6.Left = 36 And boulev6.Top = 44 Or boulev7.Left = 36 And boulev7.Top = 44 Or boulev8.Left = 36 And
+         boulev8.Top = 44 Or boulev9.Left = 36 And boulev9.Top = 44 Or boulev10.Left = 36 And boulev10.Top = 44 Or boulev11.Left = 36 And
          boulev11.Top = 44 Or boulev12.Left = 36 And boulev12.Top = 44 Or boulev13.Left = 36 And boulev13.Top = 44 Or boulev14.Left = 36 And
          boulev14.Top = 44 Or bouler1.Left = 36 And bouler1.Top = 44 Or bouler2.Left = 36 And bouler2.Top = 44 Or bouler3.Left = 36 And
          bouler3.Top = 44 Or bouler4.Left = 36 And bouler4.Top = 44 Or bouler5.Left = 36 And bouler5.Top = 44 Or bouler6.Left = 36 And
@@ -34,8 +34,8 @@ Partial Public Class Form1
             ' can be True.
             b16 = (boulev9.Left = 132 And boulev9.Top = 12 And (boulev1.Left = 132 And boulev1.Top = 44 Or boulev2.Left = 132 And
            boulev2.Top = 44 Or boulev3.Left = 132 And boulev3.Top = 44 Or boulev4.Left = 132 And boulev4.Top = 44 Or boulev5.Left =
-           132 And boulev5.Top = 44 Or boulev6.Left = 132 And boulev6.Top = 44 Or boulev9.Left = 132 And boulev9.Top = 44 Or
-           boulev9.Left = 132 And boulev9.Top = 44 Or boulev9.Left = 132 And boulev9.Top = 44 Or boulev10.Left = 132 And boulev10.Top =
+           132 And boulev5.Top = 44 Or boulev6.Left = 132 And boulev6.Top = 44 Or boulev7.Left = 132 And boulev7.Top = 44 Or
+           boulev8.Left = 132 And boulev8.Top = 44 Or boulev9.Left = 132 And boulev9.Top = 44 Or boulev10.Left = 132 And boulev10.Top =
            44 Or boulev11.Left = 132 And boulev11.Top = 44 Or boulev12.Left = 132 And boulev12.Top = 44 Or boulev13.Left = 132 And
            boulev13.Top = 44 Or boulev14.Left = 132 And boulev14.Top = 44 Or bouler1.Left = 132 And bouler1.Top = 44 Or bouler2.Left =
            132 And bouler2.Top = 44 Or bouler3.Left = 132 And bouler3.Top = 44 Or bouler4.Left = 132 And bouler4.Top = 44 Or
@@ -47,8 +47,8 @@ Partial Public Class Form1
             Else
                 b16 = (boulev9.Left = 228 And boulev9.Top = 12 And (boulev1.Left = 228 And boulev1.Top = 44 Or boulev2.Left = 228 And
          boulev2.Top = 44 Or boulev3.Left = 228 And boulev3.Top = 44 Or boulev4.Left = 228 And boulev4.Top = 44 Or boulev5.Left =
-         228 And boulev5.Top = 44 Or boulev6.Left = 228 And boulev6.Top = 44 Or boulev9.Left = 228 And boulev9.Top = 44 Or
-         boulev9.Left = 228 And boulev9.Top = 44 Or boulev9.Left = 228 And boulev9.Top = 44 Or boulev10.Left = 228 And boulev10.Top =
+         228 And boulev5.Top = 44 Or boulev6.Left = 228 And boulev6.Top = 44 Or boulev7.Left = 228 And boulev7.Top = 44 Or
+         boulev8.Left = 228 And boulev8.Top = 44 Or boulev9.Left = 228 And boulev9.Top = 44 Or boulev10.Left = 228 And boulev10.Top =
          44 Or boulev11.Left = 228 And boulev11.Top = 44 Or boulev12.Left = 228 And boulev12.Top = 44 Or boulev13.Left = 228 And
          boulev13.Top = 44 Or boulev14.Left = 228 And boulev14.Top = 44 Or bouler1.Left = 228 And bouler1.Top = 44 Or bouler2.Left =
          228 And bouler2.Top = 44 Or bouler3.Left = 228 And bouler3.Top = 44 Or bouler4.Left = 228 And bouler4.Top = 44 Or
@@ -60,8 +60,8 @@ Partial Public Class Form1
                 Else
                     b16 = (boulev9.Left = 324 And boulev9.Top = 12 And (boulev1.Left = 324 And boulev1.Top = 44 Or boulev2.Left = 324 And
             boulev2.Top = 44 Or boulev3.Left = 324 And boulev3.Top = 44 Or boulev4.Left = 324 And boulev4.Top = 44 Or boulev5.Left =
-            324 And boulev5.Top = 44 Or boulev6.Left = 324 And boulev6.Top = 44 Or boulev9.Left = 324 And boulev9.Top = 44 Or
-            boulev9.Left = 324 And boulev9.Top = 44 Or boulev9.Left = 324 And boulev9.Top = 44 Or boulev10.Left = 324 And boulev10.Top =
+            324 And boulev5.Top = 44 Or boulev6.Left = 324 And boulev6.Top = 44 Or boulev7.Left = 324 And boulev7.Top = 44 Or
+            boulev8.Left = 324 And boulev8.Top = 44 Or boulev9.Left = 324 And boulev9.Top = 44 Or boulev10.Left = 324 And boulev10.Top =
             44 Or boulev11.Left = 324 And boulev11.Top = 44 Or boulev12.Left = 324 And boulev12.Top = 44 Or boulev13.Left = 324 And
             boulev13.Top = 44 Or boulev14.Left = 324 And boulev14.Top = 44 Or bouler1.Left = 324 And bouler1.Top = 44 Or bouler2.Left =
             324 And bouler2.Top = 44 Or bouler3.Left = 324 And bouler3.Top = 44 Or bouler4.Left = 324 And bouler4.Top = 44 Or
@@ -73,8 +73,8 @@ Partial Public Class Form1
                     Else
                         b16 = (boulev9.Left = 420 And boulev9.Top = 12 And (boulev1.Left = 420 And boulev1.Top = 44 Or boulev2.Left = 420 And
                 boulev2.Top = 44 Or boulev3.Left = 420 And boulev3.Top = 44 Or boulev4.Left = 420 And boulev4.Top = 44 Or boulev5.Left =
-                420 And boulev5.Top = 44 Or boulev6.Left = 420 And boulev6.Top = 44 Or boulev9.Left = 420 And boulev9.Top = 44 Or
-                boulev9.Left = 420 And boulev9.Top = 44 Or boulev9.Left = 420 And boulev9.Top = 44 Or boulev10.Left = 420 And boulev10.Top =
+                420 And boulev5.Top = 44 Or boulev6.Left = 420 And boulev6.Top = 44 Or boulev7.Left = 420 And boulev7.Top = 44 Or
+                boulev8.Left = 420 And boulev8.Top = 44 Or boulev9.Left = 420 And boulev9.Top = 44 Or boulev10.Left = 420 And boulev10.Top =
                 44 Or boulev11.Left = 420 And boulev11.Top = 44 Or boulev12.Left = 420 And boulev12.Top = 44 Or boulev13.Left = 420 And
                 boulev13.Top = 44 Or boulev14.Left = 420 And boulev14.Top = 44 Or bouler1.Left = 420 And bouler1.Top = 44 Or bouler2.Left =
                 420 And bouler2.Top = 44 Or bouler3.Left = 420 And bouler3.Top = 44 Or bouler4.Left = 420 And bouler4.Top = 44 Or
@@ -86,8 +86,8 @@ Partial Public Class Form1
                         Else
                             b16 = (boulev9.Left = 516 And boulev9.Top = 12 And (boulev1.Left = 516 And boulev1.Top = 44 Or boulev2.Left = 516 And
                   boulev2.Top = 44 Or boulev3.Left = 516 And boulev3.Top = 44 Or boulev4.Left = 516 And boulev4.Top = 44 Or boulev5.Left =
-                  516 And boulev5.Top = 44 Or boulev6.Left = 516 And boulev6.Top = 44 Or boulev9.Left = 516 And boulev9.Top = 44 Or
-                  boulev9.Left = 516 And boulev9.Top = 44 Or boulev9.Left = 516 And boulev9.Top = 44 Or boulev10.Left = 516 And boulev10.Top =
+                  516 And boulev5.Top = 44 Or boulev6.Left = 516 And boulev6.Top = 44 Or boulev7.Left = 516 And boulev7.Top = 44 Or
+                  boulev8.Left = 516 And boulev8.Top = 44 Or boulev9.Left = 516 And boulev9.Top = 44 Or boulev10.Left = 516 And boulev10.Top =
                   44 Or boulev11.Left = 516 And boulev11.Top = 44 Or boulev12.Left = 516 And boulev12.Top = 44 Or boulev13.Left = 516 And
                   boulev13.Top = 44 Or boulev14.Left = 516 And boulev14.Top = 44 Or bouler1.Left = 516 And bouler1.Top = 44 Or bouler2.Left =
                   516 And bouler2.Top = 44 Or bouler3.Left = 516 And bouler3.Top = 44 Or bouler4.Left = 516 And bouler4.Top = 44 Or
@@ -99,8 +99,8 @@ Partial Public Class Form1
                             Else
                                 b16 = (boulev9.Left = 612 And boulev9.Top = 12 And (boulev1.Left = 612 And boulev1.Top = 44 Or boulev2.Left = 612 And
                 boulev2.Top = 44 Or boulev3.Left = 612 And boulev3.Top = 44 Or boulev4.Left = 612 And boulev4.Top = 44 Or boulev5.Left =
-                612 And boulev5.Top = 44 Or boulev6.Left = 612 And boulev6.Top = 44 Or boulev9.Left = 612 And boulev9.Top = 44 Or
-                boulev9.Left = 612 And boulev9.Top = 44 Or boulev9.Left = 612 And boulev9.Top = 44 Or boulev10.Left = 612 And boulev10.Top =
+                612 And boulev5.Top = 44 Or boulev6.Left = 612 And boulev6.Top = 44 Or boulev7.Left = 612 And boulev7.Top = 44 Or
+                boulev8.Left = 612 And boulev8.Top = 44 Or boulev9.Left = 612 And boulev9.Top = 44 Or boulev10.Left = 612 And boulev10.Top =
                 44 Or boulev11.Left = 612 And boulev11.Top = 44 Or boulev12.Left = 612 And boulev12.Top = 44 Or boulev13.Left = 612 And
                 boulev13.Top = 44 Or boulev14.Left = 612 And boulev14.Top = 44 Or bouler1.Left = 612 And bouler1.Top = 44 Or bouler2.Left =
                 612 And bouler2.Top = 44 Or bouler3.Left = 612 And bouler3.Top = 44 Or bouler4.Left = 612 And bouler4.Top = 44 Or
@@ -110,23 +110,21 @@ Partial Public Class Form1
                 612 And bouler13.Top = 44 Or bouler14.Left = 612 And bouler14.Top = 44))
                                 If b16 Then
                                 Else
-                                    ' The timer resets before the turn check. Any release over a
-                                    ' free slot, or off the columns entirely, restarts the count.
-                                    valtimer1 = 0
-                                    ' With valtimer1 at 0, the string is "00", so sec also becomes
-                                    ' 0. The two counters are reset together.
-                                    sec = CInt("0" & valtimer1.ToString)
-                                    ' A tour of 2 is green's turn. On red's turn the timer is
-                                    ' still reset above, but the ball stays where it is.
+                                    ' A tour of 2 is green's turn. On red's turn the ball stays
+                                    ' where it is.
                                     If tour = 2 Then
                                         ' This repeats the column test, so the ball moves only if
                                         ' it was released exactly on one of the seven column
-                                        ' positions at Top 12. A release anywhere else resets the
-                                        ' timer but moves nothing.
+                                        ' positions at Top 12. A release anywhere else changes
+                                        ' nothing.
                                         If boulev9.Location.X = 132 And boulev9.Location.Y = 12 Or boulev9.Location.X = 36 And boulev9.Location.Y = 12 Or
              boulev9.Location.X = 228 And boulev9.Location.Y = 12 Or boulev9.Location.X = 324 And boulev9.Location.Y = 12 Or
              boulev9.Location.X = 420 And boulev9.Location.Y = 12 Or boulev9.Location.X = 516 And boulev9.Location.Y = 12 Or
              boulev9.Location.X = 612 And boulev9.Location.Y = 12 Then
+                                            valtimer1 = 0
+                                            ' With valtimer1 at 0, the string is "00", so sec also becomes
+                                            ' 0. The two counters are reset together.
+                                            sec = CInt("0" & valtimer1.ToString)
                                             ' VB evaluates the For bounds once, so setting Top
                                             ' inside the loop does not stretch the range. Starting
                                             ' from 12, the loop runs i = 12 to 44, which is 33

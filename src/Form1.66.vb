@@ -14,15 +14,15 @@ Partial Public Class Form1
     ''' <summary>
     ''' Handles the release of violet piece boulev13. A piece resting in the top row (Top = 12) of a
     ''' free column drops one row to Top = 44, the turn passes from tour 2 to tour 1, and the turn
-    ''' timer resets. A release anywhere else still resets the timer.
+    ''' timer resets. A release anywhere else changes nothing.
     ''' </summary>
     Private Sub boulev13_mouseUpEvent(ByVal sender As System.Object, ByVal e As AxTransPicture.__TransPictureCtl_MouseUpEvent) Handles boulev13.MouseUpEvent
         ' The seven columns sit at Left = 36, 132, 228, 324, 420, 516 and 612, 96 pixels apart.
         ' The slot below counts as taken only when some listed piece has exactly that Left and Top
         ' = 44, so a piece left even one pixel off is not seen.
         If boulev13.Left = 36 And boulev13.Top = 12 And (boulev1.Left = 36 And boulev1.Top = 44 Or boulev2.Left = 36 And boulev2.Top = 44 Or boulev3.Left = 36 And boulev3.Top = 44 _
-Or boulev4.Left = 36 And boulev4.Top = 44 Or boulev5.Left = 36 And boulev5.Top = 44 Or boulev6.Left = 36 And boulev6.Top = 44 Or boulev13.Left = 36 And boulev13.Top = 44 _
- Or boulev13.Left = 36 And boulev13.Top = 44 Or boulev9.Left = 36 And boulev9.Top = 44 Or boulev10.Left = 36 And boulev10.Top = 44 Or boulev11.Left = 36 And boulev11.Top = 44 _
+Or boulev4.Left = 36 And boulev4.Top = 44 Or boulev5.Left = 36 And boulev5.Top = 44 Or boulev6.Left = 36 And boulev6.Top = 44 Or boulev7.Left = 36 And boulev7.Top = 44 _
+ Or boulev8.Left = 36 And boulev8.Top = 44 Or boulev9.Left = 36 And boulev9.Top = 44 Or boulev10.Left = 36 And boulev10.Top = 44 Or boulev11.Left = 36 And boulev11.Top = 44 _
 Or boulev12.Left = 36 And boulev12.Top = 44 Or boulev13.Left = 36 And boulev13.Top = 44 Or _
 boulev14.Left = 36 And boulev14.Top = 44 Or _
 bouler1.Left = 36 And bouler1.Top = 44 Or bouler2.Left = 36 And bouler2.Top = 44 Or bouler3.Left = 36 And bouler3.Top = 44 _
@@ -35,8 +35,8 @@ bouler14.Left = 36 And bouler14.Top = 44) Then
             ' a taken slot costs the player nothing.
             GoTo suite4
         ElseIf boulev13.Left = 132 And boulev13.Top = 12 And (boulev1.Left = 132 And boulev1.Top = 44 Or boulev2.Left = 132 And boulev2.Top = 44 Or boulev3.Left = 132 And boulev3.Top = 44 _
-Or boulev4.Left = 132 And boulev4.Top = 44 Or boulev5.Left = 132 And boulev5.Top = 44 Or boulev6.Left = 132 And boulev6.Top = 44 Or boulev13.Left = 132 And boulev13.Top = 44 _
- Or boulev13.Left = 132 And boulev13.Top = 44 Or boulev9.Left = 132 And boulev9.Top = 44 Or boulev10.Left = 132 And boulev10.Top = 44 Or boulev11.Left = 132 And boulev11.Top = 44 _
+Or boulev4.Left = 132 And boulev4.Top = 44 Or boulev5.Left = 132 And boulev5.Top = 44 Or boulev6.Left = 132 And boulev6.Top = 44 Or boulev7.Left = 132 And boulev7.Top = 44 _
+ Or boulev8.Left = 132 And boulev8.Top = 44 Or boulev9.Left = 132 And boulev9.Top = 44 Or boulev10.Left = 132 And boulev10.Top = 44 Or boulev11.Left = 132 And boulev11.Top = 44 _
 Or boulev12.Left = 132 And boulev12.Top = 44 Or boulev13.Left = 132 And boulev13.Top = 44 Or _
 boulev14.Left = 132 And boulev14.Top = 44 Or _
 bouler1.Left = 132 And bouler1.Top = 44 Or bouler2.Left = 132 And bouler2.Top = 44 Or bouler3.Left = 132 And bouler3.Top = 44 _
@@ -47,8 +47,8 @@ Or bouler7.Left = 132 And bouler7.Top = 44 _
 bouler14.Left = 132 And bouler14.Top = 44) Then
             GoTo suite4
         ElseIf boulev13.Left = 228 And boulev13.Top = 12 And (boulev1.Left = 228 And boulev1.Top = 44 Or boulev2.Left = 228 And boulev2.Top = 44 Or boulev3.Left = 228 And boulev3.Top = 44 _
-Or boulev4.Left = 228 And boulev4.Top = 44 Or boulev5.Left = 228 And boulev5.Top = 44 Or boulev6.Left = 228 And boulev6.Top = 44 Or boulev13.Left = 228 And boulev13.Top = 44 _
- Or boulev13.Left = 228 And boulev13.Top = 44 Or boulev9.Left = 228 And boulev9.Top = 44 Or boulev10.Left = 228 And boulev10.Top = 44 Or boulev11.Left = 228 And boulev11.Top = 44 _
+Or boulev4.Left = 228 And boulev4.Top = 44 Or boulev5.Left = 228 And boulev5.Top = 44 Or boulev6.Left = 228 And boulev6.Top = 44 Or boulev7.Left = 228 And boulev7.Top = 44 _
+ Or boulev8.Left = 228 And boulev8.Top = 44 Or boulev9.Left = 228 And boulev9.Top = 44 Or boulev10.Left = 228 And boulev10.Top = 44 Or boulev11.Left = 228 And boulev11.Top = 44 _
 Or boulev12.Left = 228 And boulev12.Top = 44 Or boulev13.Left = 228 And boulev13.Top = 44 Or _
 boulev14.Left = 228 And boulev14.Top = 44 Or _
 bouler1.Left = 228 And bouler1.Top = 44 Or bouler2.Left = 228 And bouler2.Top = 44 Or bouler3.Left = 228 And bouler3.Top = 44 _
@@ -59,8 +59,8 @@ Or bouler7.Left = 228 And bouler7.Top = 44 _
 bouler14.Left = 228 And bouler14.Top = 44) Then
             GoTo suite4
         ElseIf boulev13.Left = 324 And boulev13.Top = 12 And (boulev1.Left = 324 And boulev1.Top = 44 Or boulev2.Left = 324 And boulev2.Top = 44 Or boulev3.Left = 324 And boulev3.Top = 44 _
-Or boulev4.Left = 324 And boulev4.Top = 44 Or boulev5.Left = 324 And boulev5.Top = 44 Or boulev6.Left = 324 And boulev6.Top = 44 Or boulev13.Left = 324 And boulev13.Top = 44 _
- Or boulev13.Left = 324 And boulev13.Top = 44 Or boulev9.Left = 324 And boulev9.Top = 44 Or boulev10.Left = 324 And boulev10.Top = 44 Or boulev11.Left = 324 And boulev11.Top = 44 _
+Or boulev4.Left = 324 And boulev4.Top = 44 Or boulev5.Left = 324 And boulev5.Top = 44 Or boulev6.Left = 324 And boulev6.Top = 44 Or boulev7.Left = 324 And boulev7.Top = 44 _
+ Or boulev8.Left = 324 And boulev8.Top = 44 Or boulev9.Left = 324 And boulev9.Top = 44 Or boulev10.Left = 324 And boulev10.Top = 44 Or boulev11.Left = 324 And boulev11.Top = 44 _
 Or boulev12.Left = 324 And boulev12.Top = 44 Or boulev13.Left = 324 And boulev13.Top = 44 Or _
 boulev14.Left = 324 And boulev14.Top = 44 Or _
 bouler1.Left = 324 And bouler1.Top = 44 Or bouler2.Left = 324 And bouler2.Top = 44 Or bouler3.Left = 324 And bouler3.Top = 44 _
@@ -71,8 +71,8 @@ Or bouler7.Left = 324 And bouler7.Top = 44 _
 bouler14.Left = 324 And bouler14.Top = 44) Then
             GoTo suite4
         ElseIf boulev13.Left = 420 And boulev13.Top = 12 And (boulev1.Left = 420 And boulev1.Top = 44 Or boulev2.Left = 420 And boulev2.Top = 44 Or boulev3.Left = 420 And boulev3.Top = 44 _
-Or boulev4.Left = 420 And boulev4.Top = 44 Or boulev5.Left = 420 And boulev5.Top = 44 Or boulev6.Left = 420 And boulev6.Top = 44 Or boulev13.Left = 420 And boulev13.Top = 44 _
- Or boulev13.Left = 420 And boulev13.Top = 44 Or boulev9.Left = 420 And boulev9.Top = 44 Or boulev10.Left = 420 And boulev10.Top = 44 Or boulev11.Left = 420 And boulev11.Top = 44 _
+Or boulev4.Left = 420 And boulev4.Top = 44 Or boulev5.Left = 420 And boulev5.Top = 44 Or boulev6.Left = 420 And boulev6.Top = 44 Or boulev7.Left = 420 And boulev7.Top = 44 _
+ Or boulev8.Left = 420 And boulev8.Top = 44 Or boulev9.Left = 420 And boulev9.Top = 44 Or boulev10.Left = 420 And boulev10.Top = 44 Or boulev11.Left = 420 And boulev11.Top = 44 _
 Or boulev12.Left = 420 And boulev12.Top = 44 Or boulev13.Left = 420 And boulev13.Top = 44 Or _
 boulev14.Left = 420 And boulev14.Top = 44 Or _
 bouler1.Left = 420 And bouler1.Top = 44 Or bouler2.Left = 420 And bouler2.Top = 44 Or bouler3.Left = 420 And bouler3.Top = 44 _
@@ -83,8 +83,8 @@ Or bouler7.Left = 420 And bouler7.Top = 44 _
 bouler14.Left = 420 And bouler14.Top = 44) Then
             GoTo suite4
         ElseIf boulev13.Left = 516 And boulev13.Top = 12 And (boulev1.Left = 516 And boulev1.Top = 44 Or boulev2.Left = 516 And boulev2.Top = 44 Or boulev3.Left = 516 And boulev3.Top = 44 _
-Or boulev4.Left = 516 And boulev4.Top = 44 Or boulev5.Left = 516 And boulev5.Top = 44 Or boulev6.Left = 516 And boulev6.Top = 44 Or boulev13.Left = 516 And boulev13.Top = 44 _
- Or boulev13.Left = 516 And boulev13.Top = 44 Or boulev9.Left = 516 And boulev9.Top = 44 Or boulev10.Left = 516 And boulev10.Top = 44 Or boulev11.Left = 516 And boulev11.Top = 44 _
+Or boulev4.Left = 516 And boulev4.Top = 44 Or boulev5.Left = 516 And boulev5.Top = 44 Or boulev6.Left = 516 And boulev6.Top = 44 Or boulev7.Left = 516 And boulev7.Top = 44 _
+ Or boulev8.Left = 516 And boulev8.Top = 44 Or boulev9.Left = 516 And boulev9.Top = 44 Or boulev10.Left = 516 And boulev10.Top = 44 Or boulev11.Left = 516 And boulev11.Top = 44 _
 Or boulev12.Left = 516 And boulev12.Top = 44 Or boulev13.Left = 516 And boulev13.Top = 44 Or _
 boulev14.Left = 516 And boulev14.Top = 44 Or _
 bouler1.Left = 516 And bouler1.Top = 44 Or bouler2.Left = 516 And bouler2.Top = 44 Or bouler3.Left = 516 And bouler3.Top = 44 _
@@ -95,8 +95,8 @@ Or bouler7.Left = 516 And bouler7.Top = 44 _
 bouler14.Left = 516 And bouler14.Top = 44) Then
             GoTo suite4
         ElseIf boulev13.Left = 612 And boulev13.Top = 12 And (boulev1.Left = 612 And boulev1.Top = 44 Or boulev2.Left = 612 And boulev2.Top = 44 Or boulev3.Left = 612 And boulev3.Top = 44 _
-Or boulev4.Left = 612 And boulev4.Top = 44 Or boulev5.Left = 612 And boulev5.Top = 44 Or boulev6.Left = 612 And boulev6.Top = 44 Or boulev13.Left = 612 And boulev13.Top = 44 _
- Or boulev13.Left = 612 And boulev13.Top = 44 Or boulev9.Left = 612 And boulev9.Top = 44 Or boulev10.Left = 612 And boulev10.Top = 44 Or boulev11.Left = 612 And boulev11.Top = 44 _
+Or boulev4.Left = 612 And boulev4.Top = 44 Or boulev5.Left = 612 And boulev5.Top = 44 Or boulev6.Left = 612 And boulev6.Top = 44 Or boulev7.Left = 612 And boulev7.Top = 44 _
+ Or boulev8.Left = 612 And boulev8.Top = 44 Or boulev9.Left = 612 And boulev9.Top = 44 Or boulev10.Left = 612 And boulev10.Top = 44 Or boulev11.Left = 612 And boulev11.Top = 44 _
 Or boulev12.Left = 612 And boulev12.Top = 44 Or boulev13.Left = 612 And boulev13.Top = 44 Or _
 boulev14.Left = 612 And boulev14.Top = 44 Or _
 bouler1.Left = 612 And bouler1.Top = 44 Or bouler2.Left = 612 And bouler2.Top = 44 Or bouler3.Left = 612 And bouler3.Top = 44 _
@@ -110,13 +110,8 @@ bouler14.Left = 612 And bouler14.Top = 44) Then
 
 
         ' Reached whenever the column checks above did not exit, including a release outside the
-        ' top row or while tour is not 2. The timer therefore resets even when no move follows.
-        valtimer1 = 0
-        ' valtimer1 is always 0 here, so sec becomes "00". The leading "0" keeps a single digit
-        ' shown as two.
-        sec = "0" & valtimer1.ToString
-        ' Only tour 2 may move this piece. Under any other value the handler does nothing more
-        ' than reset the timer.
+        ' top row or while tour is not 2.
+        ' Only tour 2 may move this piece. Under any other value the handler does nothing more.
         If tour = 2 Then
 
             ' The occupancy checks only catch blocked columns, so the top-row position must be
@@ -125,6 +120,10 @@ bouler14.Left = 612 And bouler14.Top = 44) Then
             If boulev13.Location.X = 132 And boulev13.Location.Y = 12 Or boulev13.Location.X = 36 And boulev13.Location.Y = 12 Or boulev13.Location.X = 228 And boulev13.Location.Y = 12 _
                 Or boulev13.Location.X = 324 And boulev13.Location.Y = 12 Or boulev13.Location.X = 420 And boulev13.Location.Y = 12 Or boulev13.Location.X = 516 And boulev13.Location.Y = 12 _
                 Or boulev13.Location.X = 612 And boulev13.Location.Y = 12 Then
+                valtimer1 = 0
+                ' valtimer1 is always 0 here, so sec becomes "00". The leading "0" keeps a single digit
+                ' shown as two.
+                sec = "0" & valtimer1.ToString
                 ' The bound Top + 32 is worked out once, before the loop starts. From Top = 12 the
                 ' piece ends at 44, the row the occupancy checks look at. The piece moves one
                 ' pixel per step with no pause between steps.

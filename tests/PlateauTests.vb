@@ -30,16 +30,26 @@ Public Class PlateauTests
     <Fact>
     Public Sub UnLacherEstRefuseQuandLaPlaceEstPriseOuQueCeNestPasSonTour()
         Using fenetre = Ouvre()
-            ' Green ball on red's turn.
+            ' Green ball on red's turn: nothing moves and the clock keeps running.
+            valtimer1 = 4
             Lache(fenetre.boulev2)
             Assert.Equal(New Point(132, 12), fenetre.boulev2.Location)
             Assert.Equal(1, tour)
+            Assert.Equal(4, valtimer1)
             Lache(fenetre.bouler1)
             ' Red ball on green's turn.
+            valtimer1 = 4
             Lache(fenetre.bouler2)
             Assert.Equal(New Point(132, 528), fenetre.bouler2.Location)
             Assert.Equal(2, tour)
+            Assert.Equal(4, valtimer1)
             Lache(fenetre.boulev1)
+            ' A ball that has already moved on, released again on its side's turn.
+            valtimer1 = 4
+            Lache(fenetre.bouler1)
+            Assert.Equal(New Point(36, 496), fenetre.bouler1.Location)
+            Assert.Equal(1, tour)
+            Assert.Equal(4, valtimer1)
             ' bouler8 slid under bouler1, whose slot above is taken.
             valtimer1 = 4
             Lache(fenetre.bouler8)
@@ -51,6 +61,11 @@ Public Class PlateauTests
             Lache(fenetre.boulev8)
             Assert.Equal(New Point(36, 12), fenetre.boulev8.Location)
             Assert.Equal(2, tour)
+            valtimer1 = 4
+            Lache(fenetre.boulev1)
+            Assert.Equal(New Point(36, 44), fenetre.boulev1.Location)
+            Assert.Equal(2, tour)
+            Assert.Equal(4, valtimer1)
         End Using
     End Sub
 

@@ -27,45 +27,32 @@ Public Class PlateauTests
         End Using
     End Sub
 
+    ' A refused release: the ball stays at place, the turn stays and the clock keeps running.
+    Private Shared Sub Refuse(ByVal boule As Control, ByVal place As Point, ByVal tourAttendu As Integer)
+        valtimer1 = 4
+        Lache(boule)
+        Assert.Equal(place, boule.Location)
+        Assert.Equal(tourAttendu, tour)
+        Assert.Equal(4, valtimer1)
+    End Sub
+
     <Fact>
     Public Sub UnLacherEstRefuseQuandLaPlaceEstPriseOuQueCeNestPasSonTour()
         Using fenetre = Ouvre()
-            ' Green ball on red's turn: nothing moves and the clock keeps running.
-            valtimer1 = 4
-            Lache(fenetre.boulev2)
-            Assert.Equal(New Point(132, 12), fenetre.boulev2.Location)
-            Assert.Equal(1, tour)
-            Assert.Equal(4, valtimer1)
+            ' Green ball on red's turn.
+            Refuse(fenetre.boulev2, New Point(132, 12), 1)
             Lache(fenetre.bouler1)
             ' Red ball on green's turn.
-            valtimer1 = 4
-            Lache(fenetre.bouler2)
-            Assert.Equal(New Point(132, 528), fenetre.bouler2.Location)
-            Assert.Equal(2, tour)
-            Assert.Equal(4, valtimer1)
+            Refuse(fenetre.bouler2, New Point(132, 528), 2)
             Lache(fenetre.boulev1)
             ' A ball that has already moved on, released again on its side's turn.
-            valtimer1 = 4
-            Lache(fenetre.bouler1)
-            Assert.Equal(New Point(36, 496), fenetre.bouler1.Location)
-            Assert.Equal(1, tour)
-            Assert.Equal(4, valtimer1)
+            Refuse(fenetre.bouler1, New Point(36, 496), 1)
             ' bouler8 slid under bouler1, whose slot above is taken.
-            valtimer1 = 4
-            Lache(fenetre.bouler8)
-            Assert.Equal(New Point(36, 528), fenetre.bouler8.Location)
-            Assert.Equal(1, tour)
-            Assert.Equal(4, valtimer1)
-            ' Likewise boulev8 under boulev1.
+            Refuse(fenetre.bouler8, New Point(36, 528), 1)
+            ' Likewise boulev8 under boulev1, and boulev1 itself, already dropped.
             Lache(fenetre.bouler2)
-            Lache(fenetre.boulev8)
-            Assert.Equal(New Point(36, 12), fenetre.boulev8.Location)
-            Assert.Equal(2, tour)
-            valtimer1 = 4
-            Lache(fenetre.boulev1)
-            Assert.Equal(New Point(36, 44), fenetre.boulev1.Location)
-            Assert.Equal(2, tour)
-            Assert.Equal(4, valtimer1)
+            Refuse(fenetre.boulev8, New Point(36, 12), 2)
+            Refuse(fenetre.boulev1, New Point(36, 44), 2)
         End Using
     End Sub
 

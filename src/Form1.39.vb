@@ -123,7 +123,7 @@ Partial Public Class Form1
             facile.Checked = True
         End If
         temps = lireINI("temps", "temps")
-        a.selecttime.Text = temps
+        fenetretemps.selecttime.Text = temps
 
 
     End Sub

@@ -267,7 +267,7 @@ Partial Public Class Form1
         ' on the 30th tick after the last reset. Text with no leading number gives 0, which sec
         ' only equals right after the wrap at 60. A value above 59 never matches, because sec
         ' wraps first.
-        If (sec = Val(a.selecttime.Text)) Then
+        If (sec = Val(fenetretemps.selecttime.Text)) Then
             ' Resetting the count here gives the next side a full countdown.
             valtimer1 = 0
             sec = "0" + valtimer1.ToString()
@@ -307,7 +307,7 @@ Partial Public Class Form1
 
         ' ShowDialog blocks until the dialog closes. A modal dialog that closes is only hidden, not
         ' disposed, so selecttime keeps its text for Timer1_Tick.
-        a.ShowDialog()
+        fenetretemps.ShowDialog()
 
     End Sub
 
@@ -468,7 +468,7 @@ Partial Public Class Form1
         ' The countdown stops while help is open, so no turn is handed over during it.
         Timer1.Enabled = False
 
-        d.ShowDialog()
+        fenetreaide.ShowDialog()
         ' Not every host raises Activated once the dialog closes; the debut guard starts the new
         ' game only once.
         Form1_Activated(Me, e)

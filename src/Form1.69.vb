@@ -7,20 +7,20 @@ Partial Public Class Form1
     ''' When none can drop, nothing moves and tour stays 2.
     ''' </summary>
     Private Function lachersverts() As Action()
-        Return New Action() {Sub() boulev1_mouseUpEvent(boulev1, toto), _
-            Sub() boulev2_mouseUpEvent(boulev2, toto), _
-            Sub() boulev3_mouseUpEvent(boulev3, toto), _
-            Sub() boulev4_mouseUpEvent(boulev4, toto), _
-            Sub() boulev5_mouseUpEvent(boulev5, toto), _
-            Sub() boulev6_mouseUpEvent(boulev6, toto), _
-            Sub() boulev7_mouseUpEvent(boulev7, toto), _
-            Sub() boulev8_mouseUpEvent(boulev8, toto), _
-            Sub() boulev9_mouseUpEvent(boulev9, toto), _
-            Sub() boulev10_mouseUpEvent(boulev10, toto), _
-            Sub() boulev11_mouseUpEvent(boulev11, toto), _
-            Sub() boulev12_mouseUpEvent(boulev12, toto), _
-            Sub() boulev13_mouseUpEvent(boulev13, toto), _
-            Sub() boulev14_mouseUpEvent(boulev14, toto)}
+        Return New Action() {Sub() boulev1_mouseUpEvent(boulev1, lachersimule), _
+            Sub() boulev2_mouseUpEvent(boulev2, lachersimule), _
+            Sub() boulev3_mouseUpEvent(boulev3, lachersimule), _
+            Sub() boulev4_mouseUpEvent(boulev4, lachersimule), _
+            Sub() boulev5_mouseUpEvent(boulev5, lachersimule), _
+            Sub() boulev6_mouseUpEvent(boulev6, lachersimule), _
+            Sub() boulev7_mouseUpEvent(boulev7, lachersimule), _
+            Sub() boulev8_mouseUpEvent(boulev8, lachersimule), _
+            Sub() boulev9_mouseUpEvent(boulev9, lachersimule), _
+            Sub() boulev10_mouseUpEvent(boulev10, lachersimule), _
+            Sub() boulev11_mouseUpEvent(boulev11, lachersimule), _
+            Sub() boulev12_mouseUpEvent(boulev12, lachersimule), _
+            Sub() boulev13_mouseUpEvent(boulev13, lachersimule), _
+            Sub() boulev14_mouseUpEvent(boulev14, lachersimule)}
     End Function
 
     'Niveau difficile : boulev1, boulev2, ... boulev14 dans l'ordre

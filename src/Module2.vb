@@ -158,15 +158,15 @@ Module Module2
     ''' One instance of each form is created with the module and reused. Dialogs closed after
     ''' ShowDialog keep their control values between openings.
     ''' </summary>
-    Public b As finpartie = New finpartie()
-    Public a As timer = New timer()
-    Public c As Form1 = New Form1()
-    Public d As aide = New aide()
-    Public f As aidetout = New aidetout()
+    Public fenetrefinpartie As finpartie = New finpartie()
+    Public fenetretemps As timer = New timer()
+    Public fenetrejeu As Form1 = New Form1()
+    Public fenetreaide As aide = New aide()
+    Public fenetreregle As aidetout = New aidetout()
 
-    Public toto As New __TransPictureCtl_MouseUpEvent(0, 0, 0, 0)
+    Public lachersimule As New __TransPictureCtl_MouseUpEvent(0, 0, 0, 0)
 
-    Public toto2 As New __TransPictureCtl_MouseUpEvent(0, 0, 0, 0)
+    Public lachersimule2 As New __TransPictureCtl_MouseUpEvent(0, 0, 0, 0)
     Public ctrl As Control
     Public ctrl2 As Control
     Public ctrl3 As Control

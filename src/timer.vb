@@ -7,7 +7,7 @@ Public Class timer
         valtimer1 = 0
         ' With valtimer1 just zeroed, sec becomes "00".
         sec = "0" + (valtimer1.ToString)
-        a.Close()
+        fenetretemps.Close()
     End Sub
 
     Private Sub timer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -12,20 +12,20 @@ Public Class AideTests
                 Dim horlogearretee = False
                 Dim regle As String = Nothing
                 Ensuite(Sub()
-                            languesaffichees = d.Visible
+                            languesaffichees = fenetreaide.Visible
                             horlogearretee = Not fenetre.Timer1.Enabled
                             Ensuite(Sub()
-                                        regle = f.Label1.Text
-                                        f.Button1.PerformClick()
+                                        regle = fenetreregle.Label1.Text
+                                        fenetreregle.Button1.PerformClick()
                                     End Sub)
-                            Appelle(d.PictureBox1, "OnClick", EventArgs.Empty)
+                            Appelle(fenetreaide.PictureBox1, "OnClick", EventArgs.Empty)
                         End Sub)
                 Appelle(fenetre.aide, "OnClick", EventArgs.Empty)
                 Assert.True(languesaffichees)
                 Assert.True(horlogearretee)
                 Assert.StartsWith("La règle du jeu", regle)
-                Assert.False(d.Visible)
-                Assert.False(f.Visible)
+                Assert.False(fenetreaide.Visible)
+                Assert.False(fenetreregle.Visible)
                 Assert.True(fenetre.Enabled)
                 Assert.Equal(528, fenetre.bouler1.Top)
                 Assert.Equal(0, debut)
@@ -44,15 +44,15 @@ Public Class AideTests
         debut = 0
         Ensuite(Sub()
                     Ensuite(Sub()
-                                regle = f.Label1.Text
-                                f.Button1.PerformClick()
+                                regle = fenetreregle.Label1.Text
+                                fenetreregle.Button1.PerformClick()
                             End Sub)
-                    Appelle(d.Controls(image), "OnClick", EventArgs.Empty)
+                    Appelle(fenetreaide.Controls(image), "OnClick", EventArgs.Empty)
                 End Sub)
-        d.ShowDialog()
+        fenetreaide.ShowDialog()
         Assert.StartsWith(debutdutexte, regle)
-        Assert.False(d.Visible)
-        Assert.False(f.Visible)
+        Assert.False(fenetreaide.Visible)
+        Assert.False(fenetreregle.Visible)
         Assert.Equal(1, debut)
     End Sub
 

@@ -9,7 +9,7 @@ Public Class HorlogeTests
     <Fact>
     Public Sub ChaqueSecondeSAfficheEtLeTourPasseAuTempsChoisi()
         Using fenetre = Ouvre()
-            a.selecttime.Text = "3"
+            fenetretemps.selecttime.Text = "3"
             valtimer1 = 0
             Tic(fenetre, 2)
             Assert.Equal("2", fenetre.Label3.Text)
@@ -27,7 +27,7 @@ Public Class HorlogeTests
     <Fact>
     Public Sub SeulLOrdinateurJoueDesQueLeTempsDuRougeEstEcoule()
         Using fenetre = Ouvre(unjoueur:=True)
-            a.selecttime.Text = "3"
+            fenetretemps.selecttime.Text = "3"
             valtimer1 = 0
             Tic(fenetre, 3)
             Assert.Single(Boules(fenetre, "boulev").Where(Function(boule) boule.Top = 44))
@@ -38,7 +38,7 @@ Public Class HorlogeTests
     <Fact>
     Public Sub LeCompteRepartDeZeroApresSoixante()
         Using fenetre = Ouvre()
-            a.selecttime.Text = "30"
+            fenetretemps.selecttime.Text = "30"
             valtimer1 = 59
             Tic(fenetre, 1)
             Assert.Equal("0", fenetre.Label3.Text)
@@ -54,11 +54,11 @@ Public Class HorlogeTests
             For Each secondes In {"7", "5"}
                 valtimer1 = 2
                 Ensuite(Sub()
-                            a.selecttime.Text = secondes
-                            a.Button1.PerformClick()
+                            fenetretemps.selecttime.Text = secondes
+                            fenetretemps.Button1.PerformClick()
                         End Sub)
                 Lache(fenetre.chronometre)
-                Assert.False(a.Visible)
+                Assert.False(fenetretemps.Visible)
                 Assert.True(fenetre.Enabled)
                 Assert.Equal(secondes, lireINI("temps", "temps"))
             Next

@@ -14,7 +14,7 @@ Public Class ReglagesTests
             fenetre.Show()
             Assert.True(fenetre.seul.Checked)
             Assert.True(fenetre.difficile.Checked)
-            Assert.Equal("10", a.selecttime.Text)
+            Assert.Equal("10", fenetretemps.selecttime.Text)
             fenetre.a2.PerformClick()
             fenetre.facile.PerformClick()
         End Using

@@ -24,7 +24,7 @@ Partial Public Class Form1
 
         'Musique ci-dessous lancée en boucle dès le chargement de la forme Form1.
 
-        PlaySound("./Alchemy_4.wav", 0, 9)
+        PlaySound("./Alchemy_4.wav", 0, SND_ASYNC Or SND_LOOP)
         'Cadre
         cadre.Top = Panel1.Top - 51
         ' Every control below is placed relative to cadre, and cadre relative to Panel1, so Panel1

@@ -48,7 +48,6 @@ Module Module2
         ' valeur is the default for a missing key and what the Catch branch returns. It starts
         ' empty: Mono's marshalling throws on a Nothing string.
         Dim valeur As String = ""
-        Dim taille As Integer
 
         Try
 
@@ -57,7 +56,7 @@ Module Module2
             New System.Text.StringBuilder(32768)
 
             'Lecture
-            taille = GetPrivateProfileString _
+            GetPrivateProfileString _
             (Entete, Variable, valeur, MaString, _
             32768, _
             fichier)
@@ -77,10 +76,9 @@ Module Module2
 
         ' WritePrivateProfileString creates the file, section and key when they are missing. This
         ' function has no return type and returns Nothing.
-        Dim valider As Integer
 
         'Ecriture
-        valider = WritePrivateProfileString _
+        WritePrivateProfileString _
         (entete, variable, valeur, fichier)
 
     End Function

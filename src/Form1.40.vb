@@ -60,8 +60,7 @@ Partial Public Class Form1
             'on cherche s'il y a une bouler serree contre elle meme
             If ((bouler1.Location.X = 36) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 132) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 228) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 324) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 420) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 516) And (bouler1.Location.Y = 528)) Or ((bouler1.Location.X = 612) And (bouler1.Location.Y = 528)) Then
                 valtimer1 = 0
-                ' Joining "0" with the counter gives "00" here, because valtimer1 was just set to 0.
-                sec = ("0" + valtimer1.ToString)
+                sec = valtimer1
                 ' reperage de la collone ou est la bouler rouge
 				
 				'on bouge les boulv en dessous d' un cran

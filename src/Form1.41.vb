@@ -30,8 +30,7 @@ Partial Public Class Form1
             ' does nothing: the timer keeps running and the turn stays with red.
             If bouler2.Location.X = 132 And bouler2.Location.Y = 528 Or bouler2.Location.X = 36 And bouler2.Location.Y = 528 Or bouler2.Location.X = 228 And bouler2.Location.Y = 528 Or bouler2.Location.X = 324 And bouler2.Location.Y = 528 Or bouler2.Location.X = 420 And bouler2.Location.Y = 528 Or bouler2.Location.X = 516 And bouler2.Location.Y = 528 Or bouler2.Location.X = 612 And bouler2.Location.Y = 528 Then
                 valtimer1 = 0
-                ' With valtimer1 at zero this gives "00", which keeps the seconds text two digits wide.
-                sec = "0" & valtimer1.ToString
+                sec = valtimer1
                 ' Top steps from 528 down to 496, which is 33 assignments in one pass with no
                 ' pause between them. Bringing the ball to front on each step keeps it drawn over
                 ' neighbouring balls.

@@ -35,8 +35,7 @@ Partial Public Class Form1
                     ' row. Without it, ball 3 could be lifted from anywhere.
                     If (.Location.X = 132 And .Location.Y = 528) Or (.Location.X = 36 And .Location.Y = 528) Or (.Location.X = 228 And .Location.Y = 528) Or (.Location.X = 324 And .Location.Y = 528) Or (.Location.X = 420 And .Location.Y = 528) Or (.Location.X = 516 And .Location.Y = 528) Or (.Location.X = 612 And .Location.Y = 528) Then
                         valtimer1 = 0
-                        ' With the counter at zero this gives "00".
-                        sec = "0" & valtimer1.ToString
+                        sec = valtimer1
 
                         ' Raises the ball one pixel per step, 33 steps in all, from Top 528 to
                         ' 496. That is one row of 32 pixels, into the slot checked above.

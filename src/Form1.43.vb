@@ -50,8 +50,7 @@ Partial Public Class Form1
             ' and the turn stays with red.
             If (Me.bouler4.Location.X = 132 And Me.bouler4.Location.Y = 528) Or Me.bouler4.Location.X = 36 And Me.bouler4.Location.Y = 528 Or Me.bouler4.Location.X = 228 And Me.bouler4.Location.Y = 528 Or Me.bouler4.Location.X = 324 And Me.bouler4.Location.Y = 528 Or Me.bouler4.Location.X = 420 And Me.bouler4.Location.Y = 528 Or Me.bouler4.Location.X = 516 And Me.bouler4.Location.Y = 528 Or Me.bouler4.Location.X = 612 And Me.bouler4.Location.Y = 528 Then
                 valtimer1 = 0
-                ' "0" & 0 gives "00", which converts to 0, so sec restarts at zero along with valtimer1.
-                sec = CInt("0" & valtimer1)
+                sec = valtimer1
                 ' The bounds are read once when the loop starts, so moving Top inside the loop
                 ' does not shift the end. The piece ends at Top - 32, the square checked above,
                 ' for example 528 to 496.

@@ -30,8 +30,7 @@ Partial Public Class Form1
                 ' bottom row or outside the listed columns. Those must not move.
                 If ((bouler5.Location.X = 132 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 36 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 228 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 324 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 420 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 516 And bouler5.Location.Y = 528) Or (bouler5.Location.X = 612 And bouler5.Location.Y = 528)) Then
                     valtimer1 = 0
-                    ' With valtimer1 at 0 this gives "00", a two-digit value.
-                    sec = "0" & valtimer1.ToString
+                    sec = valtimer1
                     ' VB evaluates the loop bounds once, so changing Top inside the loop does not
                     ' move the end point. Starting from 528, this takes 33 steps and ends at Top
                     ' 496, the cell the guard found free.

@@ -31,8 +31,7 @@ Partial Public Class Form1
                 ' and the turn stays with red.
                 If (bouler6.Location.X = 132 And bouler6.Location.Y = 528 Or (bouler6.Location.X = 36 And bouler6.Location.Y = 528) Or (bouler6.Location.X = 228 And bouler6.Location.Y = 528) Or (bouler6.Location.X = 324 And bouler6.Location.Y = 528) Or (bouler6.Location.X = 420 And bouler6.Location.Y = 528) Or (bouler6.Location.X = 516 And bouler6.Location.Y = 528) Or (bouler6.Location.X = 612 And bouler6.Location.Y = 528)) Then
                     valtimer1 = 0
-                    ' With valtimer1 at 0 this builds "00", keeping the two-digit display.
-                    sec = ("0" & valtimer1.ToString)
+                    sec = valtimer1
                     ' VB evaluates the loop bounds once, so changing bouler6.Top inside does not
                     ' move the end. The ball climbs pixel by pixel from 528 to 496 (33 steps, 32
                     ' px). BringToFront keeps it drawn over the balls it passes.

@@ -48,8 +48,7 @@ Partial Public Class Form1
             ' anywhere other than the starting row doesn't move and the turn doesn't pass.
             If bouler7.Location.X = 132 And bouler7.Location.Y = 528 Or bouler7.Location.X = 36 And bouler7.Location.Y = 528 Or bouler7.Location.X = 228 And bouler7.Location.Y = 528 Or bouler7.Location.X = 324 And bouler7.Location.Y = 528 Or bouler7.Location.X = 420 And bouler7.Location.Y = 528 Or bouler7.Location.X = 516 And bouler7.Location.Y = 528 Or bouler7.Location.X = 612 And bouler7.Location.Y = 528 Then
                 valtimer1 = 0
-                ' The leading zero gives a two-character string, so 0 becomes "00".
-                sec = "0" & valtimer1.ToString
+                sec = valtimer1
 
                 ' Moves up one pixel at a time, from 528 to 496, which is 33 assignments including
                 ' both ends. It stops exactly on the square the blocking checks tested.

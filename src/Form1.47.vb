@@ -156,9 +156,7 @@ Partial Public Class Form1
             bouler8.Location.Y = 528) Or (bouler8.Location.X = 516 And bouler8.Location.Y = 528) Or _
             (bouler8.Location.X = 612 And bouler8.Location.Y = 528) Then
                 valtimer1 = 0
-                ' sec is rebuilt from valtimer1 as a string: "0" & "0" gives "00", which CInt turns
-                ' into 0.
-                sec = CInt("0" & valtimer1.ToString)
+                sec = valtimer1
                 Dim lg As Integer
                 lg = bouler8.Top
                 ' The end bound is evaluated once, at entry. So although Top changes inside the

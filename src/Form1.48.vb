@@ -231,9 +231,7 @@ Partial Public Class Form1
             Or bouler9.Location.X = 516 And bouler9.Location.Y = 528 _
             Or bouler9.Location.X = 612 And bouler9.Location.Y = 528 Then
                 valtimer1 = 0
-                ' With valtimer1 at 0 the string is "00", so sec becomes 0. The leading "0" keeps the
-                ' string non-empty for CInt.
-                sec = CInt("0" & valtimer1.ToString)
+                sec = valtimer1
                 ' Runs from Top down to Top - 32 inclusive, which is 33 steps from 528 to 496. The
                 ' ball ends exactly on the row above, where the blocked-cell tests of other balls
                 ' expect it.

@@ -40,8 +40,7 @@ Partial Public Class Form1
                 ' lying anywhere else, is ignored.
                 If bouler10.Location.X = 132 And bouler10.Location.Y = 528 Or bouler10.Location.X = 36 And bouler10.Location.Y = 528 Or bouler10.Location.X = 228 And bouler10.Location.Y = 528 Or bouler10.Location.X = 324 And bouler10.Location.Y = 528 Or bouler10.Location.X = 420 And bouler10.Location.Y = 528 Or bouler10.Location.X = 516 And bouler10.Location.Y = 528 Or bouler10.Location.X = 612 And bouler10.Location.Y = 528 Then
                     valtimer1 = 0
-                    ' sec becomes "00".
-                    sec = "0" & valtimer1.ToString
+                    sec = valtimer1
 
 
                     Dim ii As Integer

@@ -49,8 +49,7 @@ Partial Public Class Form1
             ' anywhere else changes nothing.
             If bouler11.Location.X = 132 And bouler11.Location.Y = 528 Or bouler11.Location.X = 36 And bouler11.Location.Y = 528 Or bouler11.Location.X = 228 And bouler11.Location.Y = 528 Or bouler11.Location.X = 324 And bouler11.Location.Y = 528 Or bouler11.Location.X = 420 And bouler11.Location.Y = 528 Or bouler11.Location.X = 516 And bouler11.Location.Y = 528 Or bouler11.Location.X = 612 And bouler11.Location.Y = 528 Then
                 valtimer1 = 0
-                ' "0" & 0 gives "00", which converts to 0.
-                sec = CType("0" & valtimer1, Integer)
+                sec = valtimer1
                 ' The loop bounds are evaluated once, so changing Top inside the loop does not
                 ' move the end point. From 528 the piece steps one pixel at a time through 33
                 ' values and ends exactly on 496. That is the position the guards test for the

@@ -33,8 +33,7 @@ Partial Public Class Form1
                 ' it from climbing a second time.
                 If bouler12.Location.X = 132 And bouler12.Location.Y = 528 Or bouler12.Location.X = 36 And bouler12.Location.Y = 528 Or bouler12.Location.X = 228 And bouler12.Location.Y = 528 Or bouler12.Location.X = 324 And bouler12.Location.Y = 528 Or bouler12.Location.X = 420 And bouler12.Location.Y = 528 Or bouler12.Location.X = 516 And bouler12.Location.Y = 528 Or bouler12.Location.X = 612 And bouler12.Location.Y = 528 Then
                     valtimer1 = 0
-                    ' Here valtimer1 is 0, so the string is "00" and sec becomes 0.
-                    sec = CInt("0" & valtimer1.ToString)
+                    sec = valtimer1
                     ' The loop bounds are fixed when the loop starts, so moving Top inside the
                     ' loop does not shift the range. From 528 the loop runs 33 steps and ends at
                     ' 496, which is one slot up.

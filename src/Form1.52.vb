@@ -32,9 +32,7 @@ Partial Class Form1
                 ' one of them counts as a move.
                 If (bouler13.Location.X = 132 And bouler13.Location.Y = 528 Or bouler13.Location.X = 36 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 228 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 324 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 420 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 516 And bouler13.Location.Y = 528) Or (bouler13.Location.X = 612 And bouler13.Location.Y = 528) Then
                     valtimer1 = 0
-                    ' Since valtimer1 was just set to 0, sec always becomes "00" here. The leading "0"
-                    ' pads the single digit.
-                    sec = "0" & valtimer1.ToString
+                    sec = valtimer1
                     ' The loop runs 33 times, from 528 down to 496 inclusive. It ends with
                     ' bouler13 exactly 32 pixels higher, on the row the occupancy test above
                     ' checks. Moving one pixel per step shows the ball sliding up rather than

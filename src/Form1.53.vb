@@ -48,8 +48,7 @@ Or (bouler8.Left = 612 And bouler8.Top = 496) Or (bouler9.Left = 612 And bouler9
                 ' already raised cannot move again.
                 If ((bouler14.Location.X = 132) And (bouler14.Location.Y = 528)) Or (bouler14.Location.X = 36 And bouler14.Location.Y = 528) Or bouler14.Location.X = 228 And bouler14.Location.Y = 528 Or bouler14.Location.X = 324 And bouler14.Location.Y = 528 Or bouler14.Location.X = 420 And bouler14.Location.Y = 528 Or bouler14.Location.X = 516 And bouler14.Location.Y = 528 Or bouler14.Location.X = 612 And bouler14.Location.Y = 528 Then
                     valtimer1 = 0
-                    ' With valtimer1 = 0 this gives sec = "00".
-                    sec = "0" + valtimer1.ToString()
+                    sec = valtimer1
                     ' The For bounds are evaluated once, before the body changes Top. Starting
                     ' from 528, i runs 528 down to 496, which is 33 steps. It ends exactly one row
                     ' up at Top = 496, the value the blocking test checks.

@@ -113,8 +113,7 @@ Partial Public Class Form1
                 If boulev1.Location.X = 36 And boulev1.Location.Y = 12 Or boulev1.Location.X = 132 And boulev1.Location.Y = 12 Or boulev1.Location.X = 228 And boulev1.Location.Y = 12 Or boulev1.Location.X = 324 And boulev1.Location.Y = 12 Or boulev1.Location.X = 420 And _
                    boulev1.Location.Y = 12 Or boulev1.Location.X = 516 And boulev1.Location.Y = 12 Or boulev1.Location.X = 612 And boulev1.Location.Y = 12 Then
                     valtimer1 = 0
-                    ' This gives "00", a two-character display for the zeroed timer.
-                    sec = "0" + valtimer1.ToString
+                    sec = valtimer1
                     ' The upper bound is evaluated once when the loop starts, so moving Top inside
                     ' the loop does not push it further. The token ends 32 pixels lower, going
                     ' from Top 12 to Top 44. It steps one pixel at a time so the fall is visible.

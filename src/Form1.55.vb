@@ -35,8 +35,7 @@ Partial Public Class Form1
                 ' Otherwise nothing moves and the turn stays with green.
                 If boulev2.Location.X = 132 And boulev2.Location.Y = 12 Or boulev2.Location.X = 36 And boulev2.Location.Y = 12 Or boulev2.Location.X = 228 And boulev2.Location.Y = 12 Or boulev2.Location.X = 324 And boulev2.Location.Y = 12 Or boulev2.Location.X = 420 And boulev2.Location.Y = 12 Or boulev2.Location.X = 516 And boulev2.Location.Y = 12 Or boulev2.Location.X = 612 And boulev2.Location.Y = 12 Then
                     valtimer1 = 0
-                    ' With valtimer1 at 0 the string is "00", so sec becomes 0.
-                    sec = CInt("0" & valtimer1.ToString)
+                    sec = valtimer1
                     ' The For limit Top + 32 is evaluated once, so the ball steps one pixel at a
                     ' time from 12 down to 44, the column's top slot.
                     For i = boulev2.Top To boulev2.Top + 32

@@ -227,8 +227,7 @@ bouler14.Left = 612 And bouler14.Top = 44) Then
                                         ' the drop row.
                                         If boulev3.Location.X = 132 And boulev3.Location.Y = 12 Or boulev3.Location.X = 36 And boulev3.Location.Y = 12 Or boulev3.Location.X = 228 And boulev3.Location.Y = 12 Or boulev3.Location.X = 324 And boulev3.Location.Y = 12 Or boulev3.Location.X = 420 And boulev3.Location.Y = 12 Or boulev3.Location.X = 516 And boulev3.Location.Y = 12 Or boulev3.Location.X = 612 And boulev3.Location.Y = 12 Then
                                             valtimer1 = 0
-                                            ' The string "0" & "0" gives "00", which CInt turns into 0.
-                                            sec = CInt("0" & valtimer1.ToString)
+                                            sec = valtimer1
 
                                             ' Moves the ball one pixel at a time so the fall is
                                             ' visible. From Top 12 it ends at 44, the top cell of

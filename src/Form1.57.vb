@@ -31,8 +31,7 @@ Partial Public Class Form1
                 ' is not over any slot.
                 If boulev4.Location.X = 132 And boulev4.Location.Y = 12 Or boulev4.Location.X = 36 And boulev4.Location.Y = 12 Or boulev4.Location.X = 228 And boulev4.Location.Y = 12 Or boulev4.Location.X = 324 And boulev4.Location.Y = 12 Or boulev4.Location.X = 420 And boulev4.Location.Y = 12 Or boulev4.Location.X = 516 And boulev4.Location.Y = 12 Or boulev4.Location.X = 612 And boulev4.Location.Y = 12 Then
                     valtimer1 = 0
-                    ' Builds the two-digit display text; with valtimer1 at 0 this gives "00".
-                    sec = "0" & valtimer1.ToString
+                    sec = valtimer1
                     ' The upper bound is evaluated once, so the ball steps pixel by pixel from Top
                     ' 12 to 44, the same row the occupancy test checks.
                     For i = boulev4.Top To boulev4.Top + 32

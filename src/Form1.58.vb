@@ -136,8 +136,7 @@ Partial Public Class Form1
                     Or boulev5.Location.X = 420 And boulev5.Location.Y = 12 Or boulev5.Location.X = 516 And boulev5.Location.Y = 12 _
                     Or boulev5.Location.X = 612 And boulev5.Location.Y = 12 Then
                     valtimer1 = 0
-                    ' With valtimer1 = 0 the string is "00", which CInt parses to 0.
-                    sec = CInt("0" & valtimer1.ToString)
+                    sec = valtimer1
                     ' Moves the ball from Top 12 to Top 44 one pixel per step, 33 assignments in
                     ' all. VB evaluates the For bound once, so changing Top inside the loop does
                     ' not extend it.

@@ -27,8 +27,7 @@ Partial Public Class Form1
                 ' drop to a ball resting in the top row over one of the seven columns.
                 If Me.boulev6.Location.X = 132 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 36 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 228 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 324 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 420 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 516 And Me.boulev6.Location.Y = 12 Or Me.boulev6.Location.X = 612 And Me.boulev6.Location.Y = 12 Then
                     valtimer1 = 0
-                    ' With valtimer1 just set to 0, sec becomes "00".
-                    sec = "0" & valtimer1.ToString
+                    sec = valtimer1
                     ' The end value is fixed when the loop starts, so moving Top inside the loop
                     ' does not extend it. Starting from Top 12, the ball steps one pixel at a time
                     ' and stops at 44, the row the checks above test for.

@@ -25,9 +25,7 @@ Partial Public Class Form1
                 ' board unchanged.
                 If boulev7.Location.X = 132 And boulev7.Location.Y = 12 Or boulev7.Location.X = 36 And boulev7.Location.Y = 12 Or boulev7.Location.X = 228 And boulev7.Location.Y = 12 Or boulev7.Location.X = 324 And boulev7.Location.Y = 12 Or boulev7.Location.X = 420 And boulev7.Location.Y = 12 Or boulev7.Location.X = 516 And boulev7.Location.Y = 12 Or boulev7.Location.X = 612 And boulev7.Location.Y = 12 Then
                     valtimer1 = 0
-                    ' With valtimer1 at 0, the text is "00", so sec becomes 0. Prefixing "0" keeps the
-                    ' text parseable as a number.
-                    sec = CInt("0" & valtimer1.ToString)
+                    sec = valtimer1
                     ' The end value of a VB For loop is fixed when the loop starts, so moving Top
                     ' inside it does not extend the loop. The ball moves 1 pixel per step, from 12
                     ' down to 44, which is the 32-pixel row gap.

@@ -50,8 +50,7 @@ Partial Public Class Form1
                 If boulev8.Location.X = 132 And boulev8.Location.Y = 12 Or boulev8.Location.X = 36 And boulev8.Location.Y = 12 Or boulev8.Location.X = 228 And boulev8.Location.Y = 12 Or boulev8.Location.X = 324 And boulev8.Location.Y = 12 Or boulev8.Location.X = 420 And boulev8.Location.Y = 12 Or boulev8.Location.X = 516 And boulev8.Location.Y = 12 Or boulev8.Location.X = 612 And boulev8.Location.Y = 12 Then
                     valtimer1 = 0
 
-                    ' With valtimer1 at 0, sec becomes "00".
-                    sec = "0" & valtimer1.ToString
+                    sec = valtimer1
                     ' For a top-row ball this is 12, and k4 below is 44. The 32-pixel span equals
                     ' the row pitch, so a ball falls exactly one row per click.
                     Dim initialiser4 As Integer = boulev8.Top

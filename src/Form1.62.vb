@@ -122,9 +122,7 @@ Partial Public Class Form1
              boulev9.Location.X = 420 And boulev9.Location.Y = 12 Or boulev9.Location.X = 516 And boulev9.Location.Y = 12 Or
              boulev9.Location.X = 612 And boulev9.Location.Y = 12 Then
                                             valtimer1 = 0
-                                            ' With valtimer1 at 0, the string is "00", so sec also becomes
-                                            ' 0. The two counters are reset together.
-                                            sec = CInt("0" & valtimer1.ToString)
+                                            sec = valtimer1
                                             ' VB evaluates the For bounds once, so setting Top
                                             ' inside the loop does not stretch the range. Starting
                                             ' from 12, the loop runs i = 12 to 44, which is 33

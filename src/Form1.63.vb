@@ -37,8 +37,7 @@ Partial Public Class Form1
             ' positions. A release anywhere else changes nothing.
             If boulev10.Location.X = 132 And boulev10.Location.Y = 12 Or boulev10.Location.X = 36 And boulev10.Location.Y = 12 Or boulev10.Location.X = 228 And boulev10.Location.Y = 12 Or boulev10.Location.X = 324 And boulev10.Location.Y = 12 Or boulev10.Location.X = 420 And boulev10.Location.Y = 12 Or boulev10.Location.X = 516 And boulev10.Location.Y = 12 Or boulev10.Location.X = 612 And boulev10.Location.Y = 12 Then
                 valtimer1 = 0
-                ' The value is always 0 here, so sec becomes "00", the two-digit form.
-                sec = "0" & valtimer1
+                sec = valtimer1
                 ' The To bound is worked out once, when the loop starts. Setting Top inside the
                 ' loop therefore does not push the end further out. From Top 12 the ball steps one
                 ' pixel at a time and stops at 44, the slot the full-column test checks.

@@ -39,9 +39,7 @@ Partial Public Class Form1
                 ' fall again.
                 If boulev11.Location.X = 132 And boulev11.Location.Y = 12 Or boulev11.Location.X = 36 And boulev11.Location.Y = 12 Or boulev11.Location.X = 228 And boulev11.Location.Y = 12 Or boulev11.Location.X = 324 And boulev11.Location.Y = 12 Or boulev11.Location.X = 420 And boulev11.Location.Y = 12 Or boulev11.Location.X = 516 And boulev11.Location.Y = 12 Or boulev11.Location.X = 612 And boulev11.Location.Y = 12 Then
                     valtimer1 = 0
-                    ' With valtimer1 at 0, the concatenation gives "00" and CInt turns that into 0, so sec
-                    ' restarts at zero.
-                    sec = CInt("0" & valtimer1)
+                    sec = valtimer1
                     ' The loop visits every value from Top to Top + 32 inclusive. Starting at 12,
                     ' it sets Top to 12, 13, …, 44 and ends exactly on the row below. That is 33
                     ' assignments for the one-row drop.

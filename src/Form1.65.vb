@@ -44,8 +44,7 @@ Partial Public Class Form1
                 ' tour and indicators unchanged.
                 If boulev12.Location.X = 132 And boulev12.Location.Y = 12 Or boulev12.Location.X = 36 And boulev12.Location.Y = 12 Or boulev12.Location.X = 228 And boulev12.Location.Y = 12 Or boulev12.Location.X = 324 And boulev12.Location.Y = 12 Or boulev12.Location.X = 420 And boulev12.Location.Y = 12 Or boulev12.Location.X = 516 And boulev12.Location.Y = 12 Or boulev12.Location.X = 612 And boulev12.Location.Y = 12 Then
                     valtimer1 = 0
-                    ' The "0" prefix pads the count to two characters: valtimer1 = 0 gives "00".
-                    sec = "0" & valtimer1.ToString
+                    sec = valtimer1
 
                     ' The bounds are evaluated once, so setting Top inside the loop does not shift
                     ' the range. It runs 33 times, 12 through 44, ending exactly on the Top 44 row

@@ -121,9 +121,7 @@ bouler14.Left = 612 And bouler14.Top = 44) Then
                 Or boulev13.Location.X = 324 And boulev13.Location.Y = 12 Or boulev13.Location.X = 420 And boulev13.Location.Y = 12 Or boulev13.Location.X = 516 And boulev13.Location.Y = 12 _
                 Or boulev13.Location.X = 612 And boulev13.Location.Y = 12 Then
                 valtimer1 = 0
-                ' valtimer1 is always 0 here, so sec becomes "00". The leading "0" keeps a single digit
-                ' shown as two.
-                sec = "0" & valtimer1.ToString
+                sec = valtimer1
                 ' The bound Top + 32 is worked out once, before the loop starts. From Top = 12 the
                 ' piece ends at 44, the row the occupancy checks look at. The piece moves one
                 ' pixel per step with no pause between steps.

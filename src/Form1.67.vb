@@ -57,9 +57,7 @@ Partial Public Class Form1
             If boulev14.Location.X = 132 And boulev14.Location.Y = 12 Or boulev14.Location.X = 36 And boulev14.Location.Y = 12 Or boulev14.Location.X = 228 And boulev14.Location.Y = 12 Or boulev14.Location.X = 324 And boulev14.Location.Y = 12 Or boulev14.Location.X = 420 And boulev14.Location.Y = 12 Or boulev14.Location.X = 516 And boulev14.Location.Y = 12 Or boulev14.Location.X = 612 And boulev14.Location.Y = 12 Then
                 valtimer1 = 0
 
-                ' With valtimer1 just set to 0, the text is "0" & "0" = "00", so sec becomes 0. The
-                ' leading "0" keeps the text non-empty for CInt.
-                sec = CInt("0" & valtimer1.ToString)
+                sec = valtimer1
                 ' This moves the ball one pixel at a time over 33 steps. Starting from Top 12 it
                 ' ends at Top 44, which is the row the occupancy test checks.
                 For i = boulev14.Top To boulev14.Top + 32

@@ -258,7 +258,7 @@ Partial Public Class Form1
         If sec = 60 Then
             timerminute = timerminute + 1
             valtimer1 = 0
-            sec = "0" + valtimer1.ToString()
+            sec = valtimer1
         End If
 
         Label3.Text = sec
@@ -270,7 +270,7 @@ Partial Public Class Form1
         If (sec = Val(fenetretemps.selecttime.Text)) Then
             ' Resetting the count here gives the next side a full countdown.
             valtimer1 = 0
-            sec = "0" + valtimer1.ToString()
+            sec = valtimer1
 
             ' The visible indicator shows whose time just ran out. When red is shown, green (tour
             ' = 2) takes over. passetour = 10 forces the hand-over to green whichever indicator is
@@ -446,7 +446,7 @@ Partial Public Class Form1
         suite = 0
         valtimer1 = 0
         ' valtimer1 and sec both return to 0, so the first countdown starts from the beginning.
-        sec = "0" + valtimer1.ToString()
+        sec = valtimer1
 
         ' Within this file, only restart turns Timer1 on.
         Timer1.Enabled = True

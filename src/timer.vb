@@ -5,8 +5,7 @@ Public Class timer
         ' Saves whatever is typed, since the combo accepts entries beyond its list.
         ecrireINI("temps", "temps", selecttime.Text)
         valtimer1 = 0
-        ' With valtimer1 just zeroed, sec becomes "00".
-        sec = "0" + (valtimer1.ToString)
+        sec = valtimer1
         fenetretemps.Close()
     End Sub
 

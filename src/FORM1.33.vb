@@ -1,6 +1,5 @@
 Option Explicit On
 Imports System.Math
-Imports System.Runtime.Remoting
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

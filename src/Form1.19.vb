@@ -1,4 +1,3 @@
-Imports System.Math
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -1,6 +1,4 @@
 Imports System.Math
-Imports System.Runtime.InteropServices.Marshal
-Imports System.Runtime.InteropServices
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

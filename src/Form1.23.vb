@@ -1,9 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports VB = Microsoft.VisualBasic
-Imports System
-Imports System.Drawing
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 

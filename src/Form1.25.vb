@@ -2,9 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Math
-Imports System.Drawing.Bitmap
-Imports System.Drawing
-Imports System.Convert
 
 
 Partial Public Class Form1

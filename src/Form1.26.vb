@@ -1,5 +1,4 @@
 Imports System.Math
-Imports System.Drawing.Drawing2D
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,4 @@
-Imports System.Drawing.Drawing2D
 Imports System.Math
-Imports System.Drawing.Imaging
 
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form

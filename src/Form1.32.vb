@@ -1,12 +1,3 @@
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Media
-Imports Microsoft.VisualBasic.FileIO.FileSystem
-Imports System.Windows.Forms
-Imports System.Security.AccessControl
-Imports System.ComponentModel.Design
-Imports Microsoft.Win32
-Imports Microsoft.VisualBasic.Devices
 
 
 Partial Public Class Form1

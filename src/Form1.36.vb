@@ -1,6 +1,3 @@
-Imports System.Net.Mail
-Imports System
-Imports System.IO.Ports
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

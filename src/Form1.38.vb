@@ -1,7 +1,3 @@
-Imports System.Drawing.Imaging
-Imports System.Resources
-Imports Microsoft.VisualBasic.ApplicationServices
-Imports Microsoft.Win32
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

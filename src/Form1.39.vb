@@ -1,9 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System
-Imports VB = Microsoft.VisualBasic
-Imports System.Windows.Forms
-Imports TransPicture
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

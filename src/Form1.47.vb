@@ -1,5 +1,3 @@
-Imports System.Math
-Imports System.Threading.Thread
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

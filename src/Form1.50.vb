@@ -1,8 +1,6 @@
 Option Explicit On
 Option Strict On
 
-Imports System.Windows.Forms
-Imports System.Timers
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

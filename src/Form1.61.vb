@@ -1,5 +1,3 @@
-Imports system
-Imports System.Math
 
 
 

@@ -1,5 +1,3 @@
-Imports System.Security.Cryptography
-Imports System.Math
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -1,5 +1,3 @@
-Imports System.Threading
-Imports System.Windows.Forms
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -1,6 +1,4 @@
-Imports System.Windows.Forms
 Imports System.Text
-Imports System.Runtime.InteropServices
 Imports AxTransPicture
 Imports System.IO
 

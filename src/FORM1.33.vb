@@ -6,11 +6,11 @@ Partial Public Class Form1
     Function Rotation30(ByVal AngleDegre As Integer)
         Dim r As Double, x, y As Single
         Dim LenX, LenY As Integer
-        Dim V As Object, O As Graphics
+        Dim image As Object, g As Graphics
         LenX = tourniquet30.Picture.Width
         LenY = tourniquet30.Picture.Height
-        V = tourniquet30.Picture
-        O = tourniquet30.CreateGraphics
+        image = tourniquet30.Picture
+        g = tourniquet30.CreateGraphics
 
         r = AngleDegre / 180 * PI
         ' Offset keeps the picture centre fixed while turning about the control's origin; a square
@@ -18,9 +18,9 @@ Partial Public Class Form1
         x = Sqrt(2) * (LenX) * Sin(r / 2) * Cos((PI / 4) + (r / 2))
         y = -Sqrt(2) * (LenX) * Sin(r / 2) * Cos((PI / 4) - (r / 2))
 
-        O.RotateTransform(AngleDegre)
-        O.DrawImage(CType(V, Image), x, y, LenX, LenY)
-        O.Dispose()
+        g.RotateTransform(AngleDegre)
+        g.DrawImage(CType(image, Image), x, y, LenX, LenY)
+        g.Dispose()
     End Function
 
 

@@ -3,10 +3,10 @@ Partial Public Class Form1
 
     Function Rotation9(ByVal AngleDegre As Integer)
 
-        Dim w As Integer = TOURNIQUET9.Picture.Width
-        Dim h As Integer = TOURNIQUET9.Picture.Height
+        Dim w As Integer = tourniquet9.Picture.Width
+        Dim h As Integer = tourniquet9.Picture.Height
         Dim p
-        p = TOURNIQUET9.Picture
+        p = tourniquet9.Picture
         Dim g_rotation As System.Drawing.Graphics = Me.TOURNIQUET9.CreateGraphics
         Dim rotation_angle As Double = AngleDegre / 180 * Math.PI
         ' Offset cancels the turn about the top-left origin so a square picture spins about its

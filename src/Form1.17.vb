@@ -5,15 +5,15 @@ Partial Public Class Form1
 
         Dim Angle As Double, Surface As Graphics
 
-        Dim X2 As Integer
+        Dim largeur As Integer
 
-        Dim Y2 As Integer
+        Dim hauteur As Integer
 
         Dim ImgEnTour As Object
 
-        X2 = tourniquet14.Picture.Width
+        largeur = tourniquet14.Picture.Width
 
-        Y2 = tourniquet14.Picture.Height
+        hauteur = tourniquet14.Picture.Height
 
         ImgEnTour = tourniquet14.Picture
 
@@ -21,16 +21,16 @@ Partial Public Class Form1
 
         Angle = AngleDegre / 180 * Math.PI
 
-        ' Offset keeps the point (X2/2, X2/2) fixed, so a square image spins about its centre; at
-        ' 90 degrees X=0, Y=-X2.
-        Dim X As Single = Math.Sqrt(2) * X2 * Math.Sin(Angle / 2) * Math.Cos(Math.PI / 4 + Angle / 2)
+        ' Offset keeps the point (largeur/2, largeur/2) fixed, so a square image spins about its
+        ' centre; at 90 degrees X=0, Y=-largeur.
+        Dim X As Single = Math.Sqrt(2) * largeur * Math.Sin(Angle / 2) * Math.Cos(Math.PI / 4 + Angle / 2)
 
-        Dim Y As Single = -Math.Sqrt(2) * X2 * Math.Sin(Angle / 2) * Math.Cos(Math.PI / 4 - Angle / 2)
+        Dim Y As Single = -Math.Sqrt(2) * largeur * Math.Sin(Angle / 2) * Math.Cos(Math.PI / 4 - Angle / 2)
 
         ' Must come before DrawImage, since only later drawing is rotated.
         Surface.RotateTransform(AngleDegre)
 
-        Surface.DrawImage(ImgEnTour, X, Y, X2, Y2)
+        Surface.DrawImage(ImgEnTour, X, Y, largeur, hauteur)
 
         Surface.Dispose()
 

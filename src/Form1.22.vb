@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Function Rotation19(ByVal AngleDegre As Integer)    '<- Partie ""Solution""
+    Function Rotation19(ByVal AngleDegre As Integer)
         Dim Radian As Double
         Dim GrPattern As Graphics
         Dim H, L As Integer

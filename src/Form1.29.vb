@@ -4,7 +4,7 @@ Partial Public Class Form1
     Public Function Rotation26(ByVal AngleDegre As Integer)
         Dim ang As Double
         Dim x, y As Single
-        Dim gx, gy, wid, hei As Integer
+        Dim wid, hei As Integer
         Dim Img6 As Object
         Dim gr As Graphics
 

@@ -5,21 +5,22 @@ Partial Public Class Form1
 
     Public Function Rotation29(ByVal AngleDegre As Integer)
         Dim Alpha As Double
-        Dim X, Y As Integer
-        Dim O As Object
+        Dim largeur, hauteur As Integer
+        Dim image As Object
         Dim Graph As System.Drawing.Graphics
-        X = tourniquet29.Picture.Width
-        Y = tourniquet29.Picture.Height
-        O = tourniquet29.Picture
+        largeur = tourniquet29.Picture.Width
+        hauteur = tourniquet29.Picture.Height
+        image = tourniquet29.Picture
         ' Drawn straight onto the control, so not kept across repaints.
         Graph = tourniquet29.CreateGraphics()
         Alpha = AngleDegre / 180 * Math.PI
-        ' Offset uses only the width X. Example: 0 degrees gives (0, 0); 90 degrees gives (0, -X).
-        Dim a29x1 = CSng(Math.Sqrt(2) * X * Math.Sin(Alpha / 2) * Math.Cos(Math.PI / 4 + Alpha / 2))
-        Dim a29y1 = CSng(-Math.Sqrt(2) * X * Math.Sin(Alpha / 2) * Math.Cos(Math.PI / 4 - Alpha / 2))
+        ' Offset uses only the width, largeur. Example: 0 degrees gives (0, 0); 90 degrees gives
+        ' (0, -largeur).
+        Dim x As Single = Math.Sqrt(2) * largeur * Math.Sin(Alpha / 2) * Math.Cos(Math.PI / 4 + Alpha / 2)
+        Dim y As Single = -Math.Sqrt(2) * largeur * Math.Sin(Alpha / 2) * Math.Cos(Math.PI / 4 - Alpha / 2)
         ' Must precede DrawImage, so the offset above is taken in rotated coordinates.
         Graph.RotateTransform(AngleDegre)
-        Graph.DrawImage(O, a29x1, a29y1, X, Y)
+        Graph.DrawImage(image, x, y, largeur, hauteur)
         Graph.Dispose()
     End Function
 

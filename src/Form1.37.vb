@@ -23,13 +23,13 @@ Partial Public Class Form1
 
         ' Offsets are in rotated coordinates so the picture turns about its centre rather than the
         ' top-left corner; for 90 degrees, t = 0 and h = -length.
-        Dim t As Single = CType((Math.Sqrt(2) * length * Math.Sin(Angle / 2) * Math.Cos(Math.PI / 4 + Angle / 2)), Single)
-        Dim h As Single = CType((-Math.Sqrt(2) * length * Math.Sin(Angle / 2) * Math.Cos(Math.PI / 4 - Angle / 2)), Single)
+        Dim t As Single = Math.Sqrt(2) * length * Math.Sin(Angle / 2) * Math.Cos(Math.PI / 4 + Angle / 2)
+        Dim h As Single = -Math.Sqrt(2) * length * Math.Sin(Angle / 2) * Math.Cos(Math.PI / 4 - Angle / 2)
 
         ' RotateTransform pivots about the control's origin, which is why the t and h shift is
         ' needed.
-        gp.RotateTransform(CType(AngleDegre, Single))
-        gp.DrawImage(CType(leIm, Image), t, h, CType(length, Single), CType(height, Single))
+        gp.RotateTransform(AngleDegre)
+        gp.DrawImage(CType(leIm, Image), t, h, length, height)
 
         gp.Dispose()
 

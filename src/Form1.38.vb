@@ -19,17 +19,17 @@ Partial Public Class Form1
         angle = (AngleDegre / 180) * Math.PI
 
         Dim dessinx As Single
-        Dim desziny As Single
+        Dim dessiny As Single
 
 
         ' Offset in the rotated frame; at 90 degrees: (0, -largeur).
         dessinx = Math.Sqrt(2) * largeur * Math.Sin(angle / 2) * Math.Cos(Math.PI / 4 + angle / 2)
 
-        desziny = -Math.Sqrt(2) * largeur * Math.Sin(angle / 2) * Math.Cos(Math.PI / 4 - angle / 2)
+        dessiny = -Math.Sqrt(2) * largeur * Math.Sin(angle / 2) * Math.Cos(Math.PI / 4 - angle / 2)
 
         ' Rotation pivots on the surface's top-left origin.
         hGraph.RotateTransform((AngleDegre))
-        hGraph.DrawImage(pic, dessinx, desziny, largeur, hauteur)
+        hGraph.DrawImage(pic, dessinx, dessiny, largeur, hauteur)
         ' Each call creates a new surface, released here.
         hGraph.Dispose()
 

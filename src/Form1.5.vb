@@ -18,7 +18,7 @@ Partial Public Class Form1
 
         w = tourniquet2.Picture.Width           'largeur
         h = tourniquet2.Picture.Height          'hauteur
-        original = tourniquet2.Picture          'pour restaurerTemporaire le fond d'origine
+        original = tourniquet2.Picture          'pour restaurer le fond d'origine
         gr = tourniquet2.CreateGraphics
 
         ' The / operator always yields a Double, so 45 gives 45 / 180 * pi ≈ 0.785 rad with no

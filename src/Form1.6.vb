@@ -31,7 +31,7 @@ Partial Public Class Form1
 
         ' This turns about the control's top-left corner, hence the shift above.
         b_graph.RotateTransform(AngleDegre)
-        b_graph.DrawImage(CType(Objet, Image), x0, y0, CSng(largeur), CSng(hauteur))
+        b_graph.DrawImage(CType(Objet, Image), x0, y0, largeur, hauteur)
         b_graph.Dispose()
 
     End Function

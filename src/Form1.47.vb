@@ -155,12 +155,10 @@ Partial Public Class Form1
             (bouler8.Location.X = 612 And bouler8.Location.Y = 528) Then
                 valtimer1 = 0
                 sec = valtimer1
-                Dim lg As Integer
-                lg = bouler8.Top
                 ' The end bound is evaluated once, at entry. So although Top changes inside the
                 ' loop, the bound stays at 528 - 32 = 496. That gives 33 one-pixel steps, ending
                 ' exactly on the Top 496 that the occupancy checks test for.
-                For i = lg To bouler8.Top - 32 Step -1
+                For i = bouler8.Top To bouler8.Top - 32 Step -1
                     bouler8.Top = i
                     ' The token is raised on every step so it stays drawn above the other token
                     ' controls while it slides.

@@ -42,15 +42,11 @@ Partial Public Class Form1
                     sec = valtimer1
 
 
-                    Dim ii As Integer
-                    Dim f As Integer
-                    ii = bouler10.Top
-                    f = bouler10.Top - 32
                     ' The loop steps Top from 528 down to 496 one pixel at a time, 33 assignments
                     ' in all. It finishes exactly on Top 496, the value the column checks look
                     ' for. Any other step size or end value would leave the ball off the grid.
                     ' BringToFront at each step keeps the ball drawn above the other controls.
-                    For i = ii To f Step -1
+                    For i = bouler10.Top To bouler10.Top - 32 Step -1
                         bouler10.Top = i
                         bouler10.BringToFront()
                     Next

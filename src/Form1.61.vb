@@ -49,13 +49,11 @@ Partial Public Class Form1
                     valtimer1 = 0
 
                     sec = valtimer1
-                    ' For a top-row ball this is 12, and k4 below is 44. The 32-pixel span equals
+                    ' For a top-row ball the loop runs from 12 to 44. The 32-pixel span equals
                     ' the row pitch, so a ball falls exactly one row per click.
-                    Dim initialiser4 As Integer = boulev8.Top
-                    Dim k4 As Integer = boulev8.Top + 32
                     ' Steps Top one pixel at a time, 33 assignments from 12 to 44. Nothing in the
                     ' loop waits, so there is no timing between steps.
-                    For i = initialiser4 To k4
+                    For i = boulev8.Top To boulev8.Top + 32
                         boulev8.Top = i
                         ' Keeps the moving ball drawn above overlapping controls at each position.
                         boulev8.BringToFront()

@@ -7,14 +7,14 @@ Partial Public Class Form1
     ''' the slot is taken, nothing changes at all.
     ''' </summary>
     Private Sub boulev9_mouseUpEvent(sender As Object, e As AxTransPicture.__TransPictureCtl_MouseUpEvent) Handles boulev9.MouseUpEvent
-        Dim b16 As Boolean
+        Dim bloquee As Boolean
 
         ' Each column is identified by its Left value: 36, 132, 228, 324, 420, 516 or 612, which
         ' are 96 pixels apart. Top 12 is the release row above the board, and Top 44 is the slot
         ' 32 pixels below it. And binds tighter than Or, so each Left/Top pair forms one test. The
         ' result is True only when boulev9 sits over this column and some ball already fills the
         ' slot below it.
-        b16 = (boulev9.Left = 36 And boulev9.Top = 12 And (boulev1.Left = 36 And boulev1.Top = 44 Or boulev2.Left = 36 And
+        bloquee = (boulev9.Left = 36 And boulev9.Top = 12 And (boulev1.Left = 36 And boulev1.Top = 44 Or boulev2.Left = 36 And
          boulev2.Top = 44 Or boulev3.Left = 36 And boulev3.Top = 44 Or boulev4.Left = 36 And boulev4.Top = 44 Or boulev5.Left = 36 And
          boulev5.Top = 44 Or boulev6.Left = 36 And boulev6.Top = 44 Or boulev7.Left = 36 And boulev7.Top = 44 Or boulev8.Left = 36 And
          boulev8.Top = 44 Or boulev9.Left = 36 And boulev9.Top = 44 Or boulev10.Left = 36 And boulev10.Top = 44 Or boulev11.Left = 36 And
@@ -27,12 +27,12 @@ Partial Public Class Form1
 
         ' An empty Then branch means "slot taken, do nothing". Only when no column reports a
         ' blocked slot does control reach the innermost Else.
-        If b16 Then
+        If bloquee Then
         Else
             ' The checks are nested, so each column is tested only if the earlier ones found no
             ' blocked slot. Since boulev9 has a single Left value, at most one of the seven tests
             ' can be True.
-            b16 = (boulev9.Left = 132 And boulev9.Top = 12 And (boulev1.Left = 132 And boulev1.Top = 44 Or boulev2.Left = 132 And
+            bloquee = (boulev9.Left = 132 And boulev9.Top = 12 And (boulev1.Left = 132 And boulev1.Top = 44 Or boulev2.Left = 132 And
            boulev2.Top = 44 Or boulev3.Left = 132 And boulev3.Top = 44 Or boulev4.Left = 132 And boulev4.Top = 44 Or boulev5.Left =
            132 And boulev5.Top = 44 Or boulev6.Left = 132 And boulev6.Top = 44 Or boulev7.Left = 132 And boulev7.Top = 44 Or
            boulev8.Left = 132 And boulev8.Top = 44 Or boulev9.Left = 132 And boulev9.Top = 44 Or boulev10.Left = 132 And boulev10.Top =
@@ -43,9 +43,9 @@ Partial Public Class Form1
            44 Or bouler8.Left = 132 And bouler8.Top = 44 Or bouler9.Left = 132 And bouler9.Top = 44 Or bouler10.Left = 132 And
            bouler10.Top = 44 Or bouler11.Left = 132 And bouler11.Top = 44 Or bouler12.Left = 132 And bouler12.Top = 44 Or bouler13.Left =
            132 And bouler13.Top = 44 Or bouler14.Left = 132 And bouler14.Top = 44))
-            If b16 Then
+            If bloquee Then
             Else
-                b16 = (boulev9.Left = 228 And boulev9.Top = 12 And (boulev1.Left = 228 And boulev1.Top = 44 Or boulev2.Left = 228 And
+                bloquee = (boulev9.Left = 228 And boulev9.Top = 12 And (boulev1.Left = 228 And boulev1.Top = 44 Or boulev2.Left = 228 And
          boulev2.Top = 44 Or boulev3.Left = 228 And boulev3.Top = 44 Or boulev4.Left = 228 And boulev4.Top = 44 Or boulev5.Left =
          228 And boulev5.Top = 44 Or boulev6.Left = 228 And boulev6.Top = 44 Or boulev7.Left = 228 And boulev7.Top = 44 Or
          boulev8.Left = 228 And boulev8.Top = 44 Or boulev9.Left = 228 And boulev9.Top = 44 Or boulev10.Left = 228 And boulev10.Top =
@@ -56,9 +56,9 @@ Partial Public Class Form1
          44 Or bouler8.Left = 228 And bouler8.Top = 44 Or bouler9.Left = 228 And bouler9.Top = 44 Or bouler10.Left = 228 And
          bouler10.Top = 44 Or bouler11.Left = 228 And bouler11.Top = 44 Or bouler12.Left = 228 And bouler12.Top = 44 Or bouler13.Left =
          228 And bouler13.Top = 44 Or bouler14.Left = 228 And bouler14.Top = 44))
-                If b16 Then
+                If bloquee Then
                 Else
-                    b16 = (boulev9.Left = 324 And boulev9.Top = 12 And (boulev1.Left = 324 And boulev1.Top = 44 Or boulev2.Left = 324 And
+                    bloquee = (boulev9.Left = 324 And boulev9.Top = 12 And (boulev1.Left = 324 And boulev1.Top = 44 Or boulev2.Left = 324 And
             boulev2.Top = 44 Or boulev3.Left = 324 And boulev3.Top = 44 Or boulev4.Left = 324 And boulev4.Top = 44 Or boulev5.Left =
             324 And boulev5.Top = 44 Or boulev6.Left = 324 And boulev6.Top = 44 Or boulev7.Left = 324 And boulev7.Top = 44 Or
             boulev8.Left = 324 And boulev8.Top = 44 Or boulev9.Left = 324 And boulev9.Top = 44 Or boulev10.Left = 324 And boulev10.Top =
@@ -69,9 +69,9 @@ Partial Public Class Form1
             44 Or bouler8.Left = 324 And bouler8.Top = 44 Or bouler9.Left = 324 And bouler9.Top = 44 Or bouler10.Left = 324 And
             bouler10.Top = 44 Or bouler11.Left = 324 And bouler11.Top = 44 Or bouler12.Left = 324 And bouler12.Top = 44 Or bouler13.Left =
             324 And bouler13.Top = 44 Or bouler14.Left = 324 And bouler14.Top = 44))
-                    If b16 Then
+                    If bloquee Then
                     Else
-                        b16 = (boulev9.Left = 420 And boulev9.Top = 12 And (boulev1.Left = 420 And boulev1.Top = 44 Or boulev2.Left = 420 And
+                        bloquee = (boulev9.Left = 420 And boulev9.Top = 12 And (boulev1.Left = 420 And boulev1.Top = 44 Or boulev2.Left = 420 And
                 boulev2.Top = 44 Or boulev3.Left = 420 And boulev3.Top = 44 Or boulev4.Left = 420 And boulev4.Top = 44 Or boulev5.Left =
                 420 And boulev5.Top = 44 Or boulev6.Left = 420 And boulev6.Top = 44 Or boulev7.Left = 420 And boulev7.Top = 44 Or
                 boulev8.Left = 420 And boulev8.Top = 44 Or boulev9.Left = 420 And boulev9.Top = 44 Or boulev10.Left = 420 And boulev10.Top =
@@ -82,9 +82,9 @@ Partial Public Class Form1
                 44 Or bouler8.Left = 420 And bouler8.Top = 44 Or bouler9.Left = 420 And bouler9.Top = 44 Or bouler10.Left = 420 And
                 bouler10.Top = 44 Or bouler11.Left = 420 And bouler11.Top = 44 Or bouler12.Left = 420 And bouler12.Top = 44 Or bouler13.Left =
                 420 And bouler13.Top = 44 Or bouler14.Left = 420 And bouler14.Top = 44))
-                        If b16 Then
+                        If bloquee Then
                         Else
-                            b16 = (boulev9.Left = 516 And boulev9.Top = 12 And (boulev1.Left = 516 And boulev1.Top = 44 Or boulev2.Left = 516 And
+                            bloquee = (boulev9.Left = 516 And boulev9.Top = 12 And (boulev1.Left = 516 And boulev1.Top = 44 Or boulev2.Left = 516 And
                   boulev2.Top = 44 Or boulev3.Left = 516 And boulev3.Top = 44 Or boulev4.Left = 516 And boulev4.Top = 44 Or boulev5.Left =
                   516 And boulev5.Top = 44 Or boulev6.Left = 516 And boulev6.Top = 44 Or boulev7.Left = 516 And boulev7.Top = 44 Or
                   boulev8.Left = 516 And boulev8.Top = 44 Or boulev9.Left = 516 And boulev9.Top = 44 Or boulev10.Left = 516 And boulev10.Top =
@@ -95,9 +95,9 @@ Partial Public Class Form1
                   44 Or bouler8.Left = 516 And bouler8.Top = 44 Or bouler9.Left = 516 And bouler9.Top = 44 Or bouler10.Left = 516 And
                   bouler10.Top = 44 Or bouler11.Left = 516 And bouler11.Top = 44 Or bouler12.Left = 516 And bouler12.Top = 44 Or bouler13.Left =
                   516 And bouler13.Top = 44 Or bouler14.Left = 516 And bouler14.Top = 44))
-                            If b16 Then
+                            If bloquee Then
                             Else
-                                b16 = (boulev9.Left = 612 And boulev9.Top = 12 And (boulev1.Left = 612 And boulev1.Top = 44 Or boulev2.Left = 612 And
+                                bloquee = (boulev9.Left = 612 And boulev9.Top = 12 And (boulev1.Left = 612 And boulev1.Top = 44 Or boulev2.Left = 612 And
                 boulev2.Top = 44 Or boulev3.Left = 612 And boulev3.Top = 44 Or boulev4.Left = 612 And boulev4.Top = 44 Or boulev5.Left =
                 612 And boulev5.Top = 44 Or boulev6.Left = 612 And boulev6.Top = 44 Or boulev7.Left = 612 And boulev7.Top = 44 Or
                 boulev8.Left = 612 And boulev8.Top = 44 Or boulev9.Left = 612 And boulev9.Top = 44 Or boulev10.Left = 612 And boulev10.Top =
@@ -108,7 +108,7 @@ Partial Public Class Form1
                 44 Or bouler8.Left = 612 And bouler8.Top = 44 Or bouler9.Left = 612 And bouler9.Top = 44 Or bouler10.Left = 612 And
                 bouler10.Top = 44 Or bouler11.Left = 612 And bouler11.Top = 44 Or bouler12.Left = 612 And bouler12.Top = 44 Or bouler13.Left =
                 612 And bouler13.Top = 44 Or bouler14.Left = 612 And bouler14.Top = 44))
-                                If b16 Then
+                                If bloquee Then
                                 Else
                                     ' A tour of 2 is green's turn. On red's turn the ball stays
                                     ' where it is.

@@ -1,4 +1,3 @@
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
